@@ -1,0 +1,57 @@
+Partial Class frm_softphone
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_message As System.Windows.Forms.Label
+    Friend WithEvents lbl_display As System.Windows.Forms.Label
+    Friend WithEvents cmd_tranfer As System.Windows.Forms.Button
+    Friend WithEvents ComboBoxLines As System.Windows.Forms.ComboBox
+    Friend WithEvents tmr_session As System.Windows.Forms.Timer
+    Friend WithEvents lbl_test_call_conference As System.Windows.Forms.DataGridView
+    Friend WithEvents lbl_calltime As System.Windows.Forms.Label
+    Friend WithEvents lbl_codec As System.Windows.Forms.Label
+    Friend WithEvents img_minimizar As System.Windows.Forms.PictureBox
+    Friend WithEvents img_config As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_dnd As System.Windows.Forms.Label
+    Friend WithEvents lbl_aa As System.Windows.Forms.Label
+    Friend WithEvents tmr_play_ring As System.Windows.Forms.Timer
+    Friend WithEvents btn_line_2 As System.Windows.Forms.Button
+    Friend WithEvents btn_line_6 As System.Windows.Forms.Button
+    Friend WithEvents btn_line_5 As System.Windows.Forms.Button
+    Friend WithEvents btn_line_4 As System.Windows.Forms.Button
+    Friend WithEvents btn_line_3 As System.Windows.Forms.Button
+    Friend WithEvents txt_keep_focus As System.Windows.Forms.TextBox
+    Friend WithEvents btn_key_sharp As System.Windows.Forms.Button
+    Friend WithEvents btn_key_0 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_ast As System.Windows.Forms.Button
+    Friend WithEvents btn_key_9 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_8 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_7 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_6 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_5 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_4 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_3 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_2 As System.Windows.Forms.Button
+    Friend WithEvents btn_key_1 As System.Windows.Forms.Button
+    Friend WithEvents img_aways_on_top As System.Windows.Forms.PictureBox
+    Friend WithEvents tray As System.Windows.Forms.NotifyIcon
+    Friend WithEvents img_sair As System.Windows.Forms.PictureBox
+    Friend WithEvents pnl_keyboard As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents main_pannel As System.Windows.Forms.Panel
+    Friend WithEvents tmr_form_rezise As System.Windows.Forms.Timer
+    Friend WithEvents txt_log As System.Windows.Forms.TextBox
+    Friend WithEvents img_main_pannel As System.Windows.Forms.Panel
+    Friend WithEvents img_key_pad As System.Windows.Forms.PictureBox
+    Friend WithEvents pnl_rodape As System.Windows.Forms.Panel
+    Friend WithEvents img_chamar_video As System.Windows.Forms.PictureBox
+    Friend WithEvents img_chamar As System.Windows.Forms.PictureBox
+    Friend WithEvents trk_microphone As MetroFramework.Controls.MetroTrackBar
+    Friend WithEvents trk_speaker As MetroFramework.Controls.MetroTrackBar
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents img_audio_mode As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_name As System.Windows.Forms.Label
+    Friend WithEvents img_menu As System.Windows.Forms.PictureBox
+    Friend WithEvents img_header As System.Windows.Forms.PictureBox
+    Friend WithEvents img_botton_display As System.Windows.Forms.PictureBox
+    Friend WithEvents pnl_volume As System.Windows.Forms.Panel
+End Class
