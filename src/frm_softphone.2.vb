@@ -1,4 +1,3 @@
-Imports SOFTPHONE.PortSIP.SIPCallbackEvents
 Imports System.Threading
 Imports System.Security.Permissions
 Imports System.Text

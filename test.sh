@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Installs what this machine lacks, builds the softphone with its stand-ins and runs the tests under Xvfb.
+set -e
+cd "$(dirname "$0")"
+need=""
+command -v mono >/dev/null || need="$need mono-devel"
+ls /usr/lib/libgdiplus.so* >/dev/null 2>&1 || need="$need libgdiplus"
+command -v Xvfb >/dev/null || need="$need xvfb"
+command -v sipp >/dev/null || need="$need sip-tester"
+if [ -n "$need" ]; then
+  apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need
+fi
+if [ -z "$DISPLAY" ]; then
+  Xvfb :98 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  trap "kill $! 2>/dev/null" EXIT
+  export DISPLAY=:98
+  sleep 1
+fi
+dotnet build stubs/provisioning/provisioning.vbproj -nologo -v q
+dotnet test tests/SOFTPHONE.Tests/SOFTPHONE.Tests.vbproj -nologo
