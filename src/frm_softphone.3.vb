@@ -220,7 +220,7 @@ Partial Public Class frm_softphone
                 caller_name = caller_id
             End If
 
-            Me.Invoke(New MethodInvoker(Sub() add_callhistory_entry(caller_id, caller_name, "CHAMADA PERDIDA")))
+            Me.Invoke(New MethodInvoker(Sub() add_call_history("PERDIDA", caller_id, caller_name)))
 
         End If
         _CallSessions(sessIndex).reset()

@@ -25,7 +25,7 @@ Partial Public Class frm_softphone
             Return 0
         End If
         Dim msg_x = "Transfer Ringing"
-        Invoke(New MethodInvoker(Sub() sub_add_sip_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_sip_log(msg_x)))
         Return 0
     End Function
 
@@ -36,7 +36,7 @@ Partial Public Class frm_softphone
             Return 0
         End If
         Dim msg_x = "Transfer Trying"
-        Invoke(New MethodInvoker(Sub() sub_add_sip_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_sip_log(msg_x)))
         Return 0
     End Function
 
@@ -57,7 +57,7 @@ Partial Public Class frm_softphone
         Dim msg_x As String
         msg_x = messageAccount
         msg_x = msg_x & " has FAX message."
-        Invoke(New MethodInvoker(Sub() sub_add_debug_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_debug_log(msg_x)))
         Return 0
     End Function
 
@@ -65,7 +65,7 @@ Partial Public Class frm_softphone
         Dim msg_x As String
         msg_x = messageAccount
         msg_x = msg_x & " has voice message."
-        Invoke(New MethodInvoker(Sub() sub_add_debug_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_debug_log(msg_x)))
         Return 0
     End Function
 
