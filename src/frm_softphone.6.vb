@@ -843,4 +843,64 @@ Partial Public Class frm_softphone
             MyBase.Dispose(disposing)
         End Try
     End Sub
+
+#Region "MENUS"
+    Private Sub mnu_config_Click(sender As Object, e As EventArgs) Handles mnu_config.Click
+        img_btn_config_Click(sender, e)
+    End Sub
+
+    ' Do-not-disturb reaches the SDK through call_settings.
+    Private Sub mnu_dnd_Click(sender As Object, e As EventArgs) Handles mnu_dnd.Click
+        APP_DND = Not APP_DND
+        lbl_dnd.Visible = APP_DND
+        mnu_dnd.Image = If(APP_DND, img_lib_menu_item_on.Image, img_lib_menu_item_off.Image)
+        call_settings()
+    End Sub
+
+    Private Sub mnu_aa_Click(sender As Object, e As EventArgs) Handles mnu_aa.Click
+        APP_AUTO_ANSWER = Not APP_AUTO_ANSWER
+        lbl_aa.Visible = APP_AUTO_ANSWER
+        mnu_aa.Image = If(APP_AUTO_ANSWER, img_lib_menu_item_on.Image, img_lib_menu_item_off.Image)
+    End Sub
+
+    ' Any text other than "Transferir" makes frm_transfer's OK set call forwarding.
+    Private Sub mnucwf_Click(sender As Object, e As EventArgs) Handles mnucwf.Click
+        frm_transfer.lbl_acao.Text = "Desviar"
+        frm_transfer.ShowDialog()
+    End Sub
+
+    Private Sub mnu_aways_on_top_Click(sender As Object, e As EventArgs) Handles mnu_aways_on_top.Click
+        aways_on_top(Not Me.TopMost)
+        My.Settings.app_aways_on_top = Me.TopMost
+        My.Settings.Save()
+    End Sub
+
+    ' sf_check_update returns False when a newer version exists.
+    Private Sub mnu_update_Click(sender As Object, e As EventArgs) Handles mnu_update.Click
+        If Not sf_check_update() Then frm_sf_update.Show()
+    End Sub
+
+    Private Sub mnu_sair_Click(sender As Object, e As EventArgs) Handles mnu_sair.Click, mnu_tray_sair.Click
+        img_sair_Click(sender, e)
+    End Sub
+
+    Private Sub mnu_headset_Click(sender As Object, e As EventArgs) Handles mnu_headset.Click
+        APP_AUDIO_MODE = "Headset"
+        img_audio_mode.Image = img_lib_headset.Image
+    End Sub
+
+    ' Any mode other than "Headset" makes set_audio_mode use the speakerphone devices.
+    Private Sub mnu_viva_voz_Click(sender As Object, e As EventArgs) Handles mnu_viva_voz.Click
+        APP_AUDIO_MODE = "Viva-voz"
+        img_audio_mode.Image = img_lib_speaker.Image
+    End Sub
+
+    Private Sub mnu_audio_config_Click(sender As Object, e As EventArgs) Handles mnu_audio_config.Click
+        frm_audio_mode.Show()
+    End Sub
+
+    Private Sub mnu_abrir_Click(sender As Object, e As EventArgs) Handles mnu_abrir.Click
+        tray_Click(sender, e)
+    End Sub
+#End Region
 End Class

@@ -208,6 +208,21 @@ Partial Class frm_softphone
         Me.tmr_hardware_monitor = New System.Windows.Forms.Timer(Me.components)
         Me.img_lib_menu_update = New System.Windows.Forms.PictureBox()
         Me.img_backspace = New System.Windows.Forms.PictureBox()
+        Me.MainMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnu_config = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_dnd = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_aa = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnucwf = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_aways_on_top = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_update = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_sair = New System.Windows.Forms.ToolStripMenuItem()
+        Me.audioModeMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnu_headset = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_viva_voz = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_audio_config = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSoftphone = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnu_abrir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_tray_sair = New System.Windows.Forms.ToolStripMenuItem()
         Me.pnl_keyboard.SuspendLayout()
         CType(Me.lbl_test_call_conference, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.img_minimizar, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -2485,6 +2500,93 @@ Partial Class frm_softphone
         Me.img_backspace.TabIndex = 138
         Me.img_backspace.TabStop = False
         Me.img_backspace.Visible = False
+        ' The menus come after the img_lib_* pictures, whose images they take.
+        '
+        'MainMenu
+        '
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu_config, Me.mnu_dnd, Me.mnu_aa, Me.mnucwf, Me.mnu_aways_on_top, Me.mnu_update, Me.mnu_sair})
+        Me.MainMenu.Name = "MainMenu"
+        '
+        'mnu_config
+        '
+        Me.mnu_config.Image = Me.img_lib_config.Image
+        Me.mnu_config.Name = "mnu_config"
+        Me.mnu_config.Text = "Configurações"
+        '
+        'mnu_dnd
+        '
+        Me.mnu_dnd.Image = Me.img_lib_menu_item_off.Image
+        Me.mnu_dnd.Name = "mnu_dnd"
+        Me.mnu_dnd.Text = "Não perturbe"
+        '
+        'mnu_aa
+        '
+        Me.mnu_aa.Image = Me.img_lib_menu_item_off.Image
+        Me.mnu_aa.Name = "mnu_aa"
+        Me.mnu_aa.Text = "Atendimento automático"
+        '
+        'mnucwf
+        '
+        Me.mnucwf.Image = Me.img_lib_menu_item_off.Image
+        Me.mnucwf.Name = "mnucwf"
+        Me.mnucwf.Text = "Desvio de chamadas"
+        '
+        'mnu_aways_on_top
+        '
+        Me.mnu_aways_on_top.Name = "mnu_aways_on_top"
+        Me.mnu_aways_on_top.Text = "Sempre visível"
+        '
+        'mnu_update
+        '
+        Me.mnu_update.Image = Me.img_lib_menu_update.Image
+        Me.mnu_update.Name = "mnu_update"
+        Me.mnu_update.Text = "Verificar atualização"
+        '
+        'mnu_sair
+        '
+        Me.mnu_sair.Image = Me.img_lib_close.Image
+        Me.mnu_sair.Name = "mnu_sair"
+        Me.mnu_sair.Text = "Sair"
+        '
+        'audioModeMenu
+        '
+        Me.audioModeMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu_headset, Me.mnu_viva_voz, Me.mnu_audio_config})
+        Me.audioModeMenu.Name = "audioModeMenu"
+        '
+        'mnu_headset
+        '
+        Me.mnu_headset.Image = Me.img_lib_headset.Image
+        Me.mnu_headset.Name = "mnu_headset"
+        Me.mnu_headset.Text = "Headset"
+        '
+        'mnu_viva_voz
+        '
+        Me.mnu_viva_voz.Image = Me.img_lib_speaker.Image
+        Me.mnu_viva_voz.Name = "mnu_viva_voz"
+        Me.mnu_viva_voz.Text = "Viva-voz"
+        '
+        'mnu_audio_config
+        '
+        Me.mnu_audio_config.Image = Me.img_lib_config_preto.Image
+        Me.mnu_audio_config.Name = "mnu_audio_config"
+        Me.mnu_audio_config.Text = "Configurar viva-voz"
+        '
+        'mnuSoftphone
+        '
+        Me.mnuSoftphone.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu_abrir, Me.mnu_tray_sair})
+        Me.mnuSoftphone.Name = "mnuSoftphone"
+        '
+        'mnu_abrir
+        '
+        Me.mnu_abrir.Image = Me.img_lib_phone.Image
+        Me.mnu_abrir.Name = "mnu_abrir"
+        Me.mnu_abrir.Text = "Abrir softphone"
+        '
+        'mnu_tray_sair
+        '
+        Me.mnu_tray_sair.Image = Me.img_lib_close.Image
+        Me.mnu_tray_sair.Name = "mnu_tray_sair"
+        Me.mnu_tray_sair.Text = "Sair"
         '
         'frm_softphone
         '
@@ -2692,4 +2794,19 @@ Partial Class frm_softphone
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents MainMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnu_config As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_dnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_aa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnucwf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_aways_on_top As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_update As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_sair As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents audioModeMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnu_headset As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_viva_voz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_audio_config As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSoftphone As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnu_abrir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_tray_sair As System.Windows.Forms.ToolStripMenuItem
 End Class

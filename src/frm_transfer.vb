@@ -35,7 +35,7 @@ Public Class frm_transfer
     ''' Hides instead of closing, so the same form instance can be shown again.
     ''' </summary>
     Private Sub img_sair_Click(sender As System.Object, e As System.EventArgs) Handles img_sair.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
 #End Region
@@ -53,7 +53,7 @@ Public Class frm_transfer
 #End Region
 
     Private Sub cmd_cancel_Click(sender As System.Object, e As System.EventArgs) Handles cmd_cancel.Click
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub cmd_ok_Click(sender As System.Object, e As System.EventArgs) Handles cmd_ok.Click
@@ -70,10 +70,10 @@ Public Class frm_transfer
                 frm_softphone.lbl_cfw.Visible = True
                 Dim txt_log As String = "Desvio ativado"
                 add_sip_log(txt_log, 0)
-                mnucwf.Image = frm_softphone.img_lib_menu_item_on.Image
+                frm_softphone.mnucwf.Image = frm_softphone.img_lib_menu_item_on.Image
             End If
         End If
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
