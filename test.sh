@@ -17,4 +17,7 @@ if [ -z "$DISPLAY" ]; then
   sleep 1
 fi
 dotnet build stubs/provisioning/provisioning.vbproj -nologo -v q
-dotnet test tests/SOFTPHONE.Tests/SOFTPHONE.Tests.vbproj -nologo
+dotnet build tests/SOFTPHONE.Tests/SOFTPHONE.Tests.vbproj -nologo -v q
+# The tests keep their settings, history and data in folders of their own.
+data=$(mktemp -d)
+XDG_CONFIG_HOME=$data XDG_DATA_HOME=$data dotnet test tests/SOFTPHONE.Tests/SOFTPHONE.Tests.vbproj --no-build -nologo

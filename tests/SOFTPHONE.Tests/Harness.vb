@@ -1,6 +1,6 @@
-' Test helpers: one UI thread for every test, waiting while the UI thread pumps, clicks, and SIPp on loopback.
-
-Public Module Harness
+' Test helpers: one UI thread for every test, waiting while the UI thread pumps, clicks, the program's default
+' forms and settings, SIPp on loopback, the provisioning stand-in, and the program run as a process of its own.
+Friend Module Harness
 
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private uiThread As Thread
@@ -11,7 +11,7 @@ Public Module Harness
             ' The program finds Ring.wav as BaseDirectory & "Ring.wav", as it does beside its executable; the test
             ' host's domain names its folder without the closing separator.
             Dim setup = GetType(AppDomain).GetProperty("SetupInformationNoCopy", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(AppDomain.CurrentDomain)
-            setup.ApplicationBase = IO.Path.GetDirectoryName(GetType(Harness).Assembly.Location) & IO.Path.DirectorySeparatorChar
+            setup.ApplicationBase = Bin & IO.Path.DirectorySeparatorChar
             uiThread = New Thread(Sub()
                                       For Each a In work.GetConsumingEnumerable()
                                           a()
@@ -54,25 +54,133 @@ Public Module Harness
         Loop
     End Sub
 
+    ''' Runs action once from inside the modal loop of the dialog that the next call opens (ShowDialog blocks).
+    Public Sub WhileModal(action As Action)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               action()
+                           End Sub
+        t.Start()
+    End Sub
+
     ''' Raises a control's Click as a mouse click does.
     Public Sub ClickOn(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' Calls a private member of an object.
+    ''' Calls a member that the program keeps private.
     Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
         Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
     End Function
 
-    Public ReadOnly Property Root As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+    Public ReadOnly Property Bin As String = IO.Path.GetDirectoryName(GetType(Harness).Assembly.Location)
+    Public ReadOnly Property Root As String = IO.Path.GetFullPath(IO.Path.Combine(Bin, "..", "..", "..", "..", ".."))
 
-    ''' Starts SIPp on 127.0.0.1 with a scenario of stubs/pbx; the process is ended by Dispose.
+    Public ReadOnly Property S As SOFTPHONE.My.MySettings
+        Get
+            Return SOFTPHONE.My.MySettings.Default
+        End Get
+    End Property
+
+    Public ReadOnly Property Phone As SOFTPHONE.frm_softphone
+        Get
+            Return SOFTPHONE.My.MyProject.Forms.frm_softphone
+        End Get
+    End Property
+
+    ''' Settings back to their defaults, with extension 100 (password 1234) on the PBX at 127.0.0.1:pbxPort.
+    Public Sub UseAccount(pbxPort As Integer)
+        S.Reset()
+        S.sip_server = "127.0.0.1" : S.sip_port = pbxPort
+        S.sip_username = "100" : S.sip_auth_name = "100" : S.sip_password = "1234"
+    End Sub
+
+    ''' Shows the softphone on the PBX at pbxPort and waits until it has registered.
+    Public Function StartPhone(pbxPort As Integer) As SOFTPHONE.frm_softphone
+        UseAccount(pbxPort)
+        Dim f = Phone
+        f.Show()
+        WaitFor(Function() f.lbl_message.Text = "Ramal 100 registrado", "registro")
+        Return f
+    End Function
+
+    ''' Unregisters and closes the softphone, so the next test gets a new one.
+    Public Sub StopPhone()
+        If SOFTPHONE.My.MyProject.Forms.m_frm_softphone Is Nothing Then Return
+        Phone.unregister_sip()
+        Phone.Close()
+        SOFTPHONE.My.MyProject.Forms.frm_popup_call.Hide()
+    End Sub
+
+    ''' Starts SIPp on 127.0.0.1 with a scenario of stubs/pbx (it logs to its own file, see SippLog).
     Public Function Sipp(scenario As String, args As String) As Process
         Dim psi As New ProcessStartInfo("sipp", "-sf " & IO.Path.Combine(Root, "stubs", "pbx", scenario) & " -i 127.0.0.1 -nostdin -trace_logs " & args)
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         psi.RedirectStandardError = True
         psi.WorkingDirectory = IO.Path.GetTempPath()
+        Dim p = Process.Start(psi)
+        Thread.Sleep(200)
+        Return p
+    End Function
+
+    ''' The PBX stand-in (pbx.xml) on 127.0.0.1:port, its media echoed on mediaPort.
+    Public Function StartPbx(port As Integer, mediaPort As Integer) As Process
+        Return Sipp("pbx.xml", "-p " & port & " -mp " & mediaPort & " -rtp_echo")
+    End Function
+
+    Public Function SippLog(p As Process) As String
+        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "*_" & p.Id & "_logs.log").FirstOrDefault()
+        If f Is Nothing Then Return ""
+        Using r As New IO.StreamReader(New IO.FileStream(f, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
+            Return r.ReadToEnd()
+        End Using
+    End Function
+
+    ''' The softphone's SIP port, from the REGISTER Contact that the PBX logged.
+    Public Function PhonePort(pbx As Process) As Integer
+        Dim m = Text.RegularExpressions.Regex.Match(SippLog(pbx), "REGISTER .*?@127\.0\.0\.1:(\d+)")
+        Return CInt(m.Groups(1).Value)
+    End Function
+
+    Public Sub Kill(p As Process)
+        If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
+        If p IsNot Nothing Then p.WaitForExit()
+    End Sub
+
+    ''' The provisioning stand-in on 127.0.0.1:port announcing newestVersion; sf_ws_url points at it.
+    Public Function StartProvisioning(port As Integer, newestVersion As String) As Process
+        Dim exe = IO.Path.Combine(Root, "stubs", "provisioning", "bin", "Debug", "net48", "provisioning.exe")
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ 127.0.0.1 " & port & " " & newestVersion)
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Dim p = Process.Start(psi)
+        S.sf_ws_url = "http://127.0.0.1:" & port & "/"
+        Thread.Sleep(1500)
+        Return p
+    End Function
+
+    ''' The code the provisioning stand-in "mailed" to email, from its log.
+    Public Function MailedCode(email As String) As String
+        Dim log = IO.Path.Combine(Root, "stubs", "provisioning", "bin", "Debug", "net48", "provisioning.log")
+        Dim m = Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(log), "Código para " & Text.RegularExpressions.Regex.Escape(email) & ": (\w{6})")
+        Return m(m.Count - 1).Groups(1).Value
+    End Function
+
+    ''' Runs the program (bin of the test) as a process of its own, with data (a new folder when Nothing) as its
+    ''' data and config folders, and the settings this test has set and saved. End in the program ends only that process.
+    Public Function RunProgram(Optional ByRef data As String = Nothing) As Process
+        S.Save()
+        Dim exe = IO.Path.Combine(Bin, "SOFTPHONE.exe")
+        If data Is Nothing Then data = IO.Path.Combine(IO.Path.GetTempPath(), "softphone_data_" & Guid.NewGuid().ToString("N"))
+        Dim hash = String.Concat(Security.Cryptography.SHA1.Create().ComputeHash(Text.Encoding.UTF8.GetBytes("file://" & exe)).Select(Function(b) b.ToString("x2")))
+        Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(data, "SOFTPHONE", "SOFTPHONE.exe_Url_" & hash)).FullName
+        IO.File.Copy(Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath, IO.Path.Combine(dir, "user.config"), True)
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """")
+        psi.UseShellExecute = False
+        psi.EnvironmentVariables("XDG_DATA_HOME") = data
+        psi.EnvironmentVariables("XDG_CONFIG_HOME") = data
         Return Process.Start(psi)
     End Function
 
