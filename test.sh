@@ -7,6 +7,7 @@ command -v mono >/dev/null || need="$need mono-devel"
 ls /usr/lib/libgdiplus.so* >/dev/null 2>&1 || need="$need libgdiplus"
 command -v Xvfb >/dev/null || need="$need xvfb"
 command -v sipp >/dev/null || need="$need sip-tester"
+command -v xdotool >/dev/null || need="$need xdotool"
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need
 fi
