@@ -246,7 +246,7 @@ Partial Public Class frm_softphone
         _sdkLib.joinToConference(_CallSessions(index).getSessionId())
 
         ' If the session is in hold, doUnHold
-        If (_CallSessions(index).getSessionState()) Then
+        If (_CallSessions(index).getHoldState()) Then
             _sdkLib.unHold(_CallSessions(index).getSessionId())
             _CallSessions(index).setHoldState(False)
             _CallSessions(index).wn_set_session_state("UP")

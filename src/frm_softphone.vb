@@ -61,6 +61,13 @@ Partial Public Class frm_softphone
     Friend WithEvents img_lib_menu_update As System.Windows.Forms.PictureBox
     Friend WithEvents img_backspace As System.Windows.Forms.PictureBox
 
+    ' Under Mono the window must exist before Load starts the SDK: an answer that comes during Load is then invoked
+    ' on this form's thread, not run on the SDK's thread against another default instance.
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If value AndAlso Not IsHandleCreated Then CreateHandle()
+        MyBase.SetVisibleCore(value)
+    End Sub
+
     ' Hooks called from the SIP callbacks and the form's start.
     Sub update_callhistory_display()
         Dim l = call_history_lines()
