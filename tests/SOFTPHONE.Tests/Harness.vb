@@ -32,7 +32,8 @@ Friend Module Harness
                          done.Set()
                      End Try
                  End Sub)
-        done.Wait()
+        ' A dialog that nobody closes holds the UI thread: the test fails instead of the run hanging.
+        If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("A thread da interface não voltou")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -131,7 +132,8 @@ Friend Module Harness
     End Function
 
     Public Function SippLog(p As Process) As String
-        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "*_" & p.Id & "_logs.log").FirstOrDefault()
+        ' Process ids come round again: the newest log of that id is this process's.
+        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "*_" & p.Id & "_logs.log").OrderBy(AddressOf IO.File.GetLastWriteTimeUtc).LastOrDefault()
         If f Is Nothing Then Return ""
         Using r As New IO.StreamReader(New IO.FileStream(f, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
             Return r.ReadToEnd()
@@ -169,14 +171,18 @@ Friend Module Harness
     End Function
 
     ''' Runs the program (bin of the test) as a process of its own, with data (a new folder when Nothing) as its
-    ''' data and config folders, and the settings this test has set and saved. End in the program ends only that process.
+    ''' data and config folders, and this test's settings written where the program reads its user settings under
+    ''' Mono. End in the program ends only that process.
     Public Function RunProgram(Optional ByRef data As String = Nothing) As Process
-        S.Save()
         Dim exe = IO.Path.Combine(Bin, "SOFTPHONE.exe")
         If data Is Nothing Then data = IO.Path.Combine(IO.Path.GetTempPath(), "softphone_data_" & Guid.NewGuid().ToString("N"))
         Dim hash = String.Concat(Security.Cryptography.SHA1.Create().ComputeHash(Text.Encoding.UTF8.GetBytes("file://" & exe)).Select(Function(b) b.ToString("x2")))
         Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(data, "SOFTPHONE", "SOFTPHONE.exe_Url_" & hash)).FullName
-        IO.File.Copy(Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath, IO.Path.Combine(dir, "user.config"), True)
+        Dim values = From p As Configuration.SettingsProperty In S.Properties
+                     Select New XElement("setting", New XAttribute("name", p.Name), New XAttribute("serializeAs", "String"), New XElement("value", S(p.Name).ToString()))
+        Call New XElement("configuration", New XElement("configSections", New XElement("sectionGroup", New XAttribute("name", "userSettings"), New XAttribute("type", GetType(Configuration.UserSettingsGroup).AssemblyQualifiedName),
+            New XElement("section", New XAttribute("name", "SOFTPHONE.My.MySettings"), New XAttribute("type", GetType(Configuration.ClientSettingsSection).AssemblyQualifiedName)))),
+            New XElement("userSettings", New XElement("SOFTPHONE.My.MySettings", values))).Save(IO.Path.Combine(dir, "user.config"))
         Dim psi As New ProcessStartInfo("mono", """" & exe & """")
         psi.UseShellExecute = False
         psi.EnvironmentVariables("XDG_DATA_HOME") = data
