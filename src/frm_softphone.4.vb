@@ -631,6 +631,7 @@ Partial Public Class frm_softphone
         add_call_history("PERDIDA", caller_id_clean, cid_line)
 
         _CallSessions(_CurrentlyLine).reset()
+        hide_from_popup()
         pnl_chamar.BringToFront()
         img_key_pad.BringToFront()
         Dim msg_text = "Chamada rejeitada"

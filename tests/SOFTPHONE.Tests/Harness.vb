@@ -90,6 +90,16 @@ Friend Module Harness
         End Get
     End Property
 
+    ''' A private field of the PortSIP stand-in that the softphone uses.
+    Public Function Sdk(field As String) As Object
+        Return Phone._sdkLib.GetType().GetField(field, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Phone._sdkLib)
+    End Function
+
+    ''' What the PortSIP stand-in was told (it records it for the calls that have no device behind them).
+    Public Function Told(what As String) As Object
+        Return CType(Sdk("_told"), Dictionary(Of String, Object))(what)
+    End Function
+
     ''' Settings back to their defaults, with extension 100 (password 1234) on the PBX at 127.0.0.1:pbxPort.
     Public Sub UseAccount(pbxPort As Integer)
         S.Reset()

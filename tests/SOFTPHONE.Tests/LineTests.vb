@@ -1,5 +1,5 @@
 ' Jobs 13 (hold), 14 (six lines), 15 (blind transfer), 16 (call forward), 19 (conference) and 27 (transfer asked
-' by the far end), and the free-line rule of the keypad. The PBX (pbx.xml) is on 5300, a far end calling in on 5301.
+' by the far end), and the free-line rule of the keypad. The PBX (pbx.xml) is on 15300, a far end calling in on 15301.
 Public Class LineTests
     Implements IDisposable
 
@@ -12,8 +12,8 @@ Public Class LineTests
     End Sub
 
     Private Sub Start()
-        pbx = StartPbx(5300, 6300)
-        OnUi(Sub() StartPhone(5300))
+        pbx = StartPbx(15300, 16300)
+        OnUi(Sub() StartPhone(15300))
     End Sub
 
     Private Function Line(i As Integer) As String
@@ -34,7 +34,7 @@ Public Class LineTests
 
     ' A call from the far end (scenario incoming.xml or refer.xml) to the softphone.
     Private Sub CallIn(scenario As String)
-        far = Sipp(scenario, "-p 5301 -mp 6310 -m 1 -s 100 127.0.0.1:" & PhonePort(pbx))
+        far = Sipp(scenario, "-p 15301 -mp 16310 -m 1 -s 100 127.0.0.1:" & PhonePort(pbx))
     End Sub
 
     Private Function Log() As String

@@ -9,8 +9,8 @@ Public Class RegisterTests
     End Sub
 
     <Fact> Public Sub Registers_with_the_pbx()
-        pbx = StartPbx(5062, 6200)
-        OnUi(Sub() StartPhone(5062))
+        pbx = StartPbx(15062, 16062)
+        OnUi(Sub() StartPhone(15062))
         Assert.Contains("REGISTER", SippLog(pbx))
         Assert.True(PhonePort(pbx) > 0)
     End Sub

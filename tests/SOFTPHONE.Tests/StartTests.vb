@@ -1,6 +1,6 @@
 ' Jobs 1-7 (start, second copy, e-mail setup, update notice, basic and advanced settings, reset) and the rules they
 ' rest on: check_init_settings, the e-mail check, the transport/SRTP/resolution choices, the codec list, a refused
-' registration. PBX/SIPp on ports 5101-5199 (media 6101-6199), provisioning stand-in on 8101-8119.
+' registration. PBX/SIPp on ports 15101-15199 (media 16101-16199), provisioning stand-in on 8101-8119.
 Public Class StartTests
     Implements IDisposable
 
@@ -24,15 +24,6 @@ Public Class StartTests
         Return New Version(v.Major + plus, v.Minor, v.Build, v.Revision).ToString
     End Function
 
-    ' What the PortSIP stand-in was told (it keeps it in private fields).
-    Private Function Sdk(field As String) As Object
-        Return Phone._sdkLib.GetType().GetField(field, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Phone._sdkLib)
-    End Function
-
-    Private Function Told(what As String) As Object
-        Return CType(Sdk("_told"), Dictionary(Of String, Object))(what)
-    End Function
-
     Private Function AudioCodecs() As String
         Return String.Join(" ", CType(Sdk("_audio"), IEnumerable(Of SOFTPHONE.PortSIP.AUDIOCODEC_TYPE)).Select(Function(c) c.ToString.Replace("AUDIOCODEC_", "")))
     End Function
@@ -52,7 +43,7 @@ Public Class StartTests
     <InlineData("12$1001", "errada", "frm_email_setting")>
     <InlineData("12$1001", "senha1001", "frm_softphone")>
     Public Sub Start_goes_to_setup_or_softphone(user As String, password As String, expected As String)
-        UseAccount(5121)
+        UseAccount(15121)
         S.sip_username = user : S.sip_password = password
         prov = StartProvisioning(8101, Ver())
         OnUi(Sub()
@@ -144,7 +135,7 @@ Public Class StartTests
 
     ' Job 4: with a newer version on the service the start shows the notice; going on opens the softphone.
     <Fact> Public Sub Update_notice_then_softphone()
-        UseAccount(5122)
+        UseAccount(15122)
         S.sip_username = "12$1001" : S.sip_password = "senha1001"
         prov = StartProvisioning(8103, Ver(1))
         OnUi(Sub()
@@ -162,9 +153,9 @@ Public Class StartTests
     ' the PBX and starts again. The default server is withheld in this build (it decodes to ""), so the restart
     ' asks for the settings again instead of registering.
     <Fact> Public Sub Basic_settings_checked_and_saved()
-        pbx = StartPbx(5123, 6123)
+        pbx = StartPbx(15123, 16123)
         OnUi(Sub()
-                 Dim p = StartPhone(5123)
+                 Dim p = StartPhone(15123)
                  ClickOn(p.img_btn_config)
                  Dim f = SOFTPHONE.My.MyProject.Forms.frm_basic_settings
                  Assert.True(f.Visible)
@@ -195,20 +186,20 @@ Public Class StartTests
     ' Job 6: "Avançado" opens the advanced settings with the saved values; Save keeps the new ones and registers
     ' on the new server port with the new account, transport and codecs.
     <Fact> Public Sub Advanced_settings_loaded_saved_and_registered()
-        pbx = StartPbx(5124, 6124)
-        pbx2 = StartPbx(5125, 6128)
+        pbx = StartPbx(15124, 16124)
+        pbx2 = StartPbx(15125, 16128)
         OnUi(Sub()
-                 Dim p = StartPhone(5124)
+                 Dim p = StartPhone(15124)
                  S.transfer_code = "*2" : S.sip_srtp = "Force" : S.video_resolution = "QCIF"
                  ClickOn(p.img_btn_config)
                  ClickOn(SOFTPHONE.My.MyProject.Forms.frm_basic_settings.cmd_avancado)
                  Dim f = SOFTPHONE.My.MyProject.Forms.frm_settings
                  Assert.True(f.Visible)
-                 Assert.Equal({"127.0.0.1", "5124", "100", "100", "1234", "UDP", "Force", "QCIF", "*2"},
+                 Assert.Equal({"127.0.0.1", "15124", "100", "100", "1234", "UDP", "Force", "QCIF", "*2"},
                               {f.txt_sip_server.Text, f.txt_sip_port.Text, f.txt_sip_username.Text, f.txt_sip_authname.Text, f.txt_sip_password.Text,
                                f.cbx_transport_type.Text, f.cbx_srtp.Text, f.cbx_video_resolution.Text, f.txt_transfer_code.Text})
                  Assert.True(f.chk_audiocodec_pcmu.Checked AndAlso f.chk_audiocodec_g729.Checked)
-                 f.txt_sip_port.Text = "5125" : f.txt_sip_username.Text = "101" : f.txt_sip_authname.Text = "101"
+                 f.txt_sip_port.Text = "15125" : f.txt_sip_username.Text = "101" : f.txt_sip_authname.Text = "101"
                  f.cbx_transport_type.Text = "TCP" : f.cbx_srtp.Text = "Prefer" : f.cbx_video_resolution.Text = "VGA"
                  f.chk_audiocodec_pcmu.Checked = False : f.chk_audiocodec_g729.Checked = False
                  f.txt_transfer_code.Text = "*7"
@@ -217,7 +208,7 @@ Public Class StartTests
                  Assert.Contains("sip:101@", SippLog(pbx2))
                  Assert.Contains("Expires: 0", SippLog(pbx))
                  S.Reload()
-                 Assert.Equal({"5125", "101", "TCP", "Prefer", "VGA", "False", "*7"}, {CStr(S.sip_port), S.sip_username, S.sip_transport_type, S.sip_srtp, S.video_resolution, CStr(S.audiocodec_pcmu), S.transfer_code})
+                 Assert.Equal({"15125", "101", "TCP", "Prefer", "VGA", "False", "*7"}, {CStr(S.sip_port), S.sip_username, S.sip_transport_type, S.sip_srtp, S.video_resolution, CStr(S.audiocodec_pcmu), S.transfer_code})
                  Assert.Equal(CObj(SOFTPHONE.PortSIP.TRANSPORT_TYPE.TRANSPORT_TCP), Told("transport"))
                  Assert.Equal("PCMA ILBC GSM AMR G722 SPEEX G7221 OPUS DTMF", AudioCodecs())
              End Sub)
@@ -226,7 +217,7 @@ Public Class StartTests
     ' Job 7: dialing #9#73887## and confirming resets every setting and ends the program (run as its own process);
     ' its saved settings are the reset values; the transfer code is kept.
     <Fact> Public Sub Reset_code_resets_settings_and_ends()
-        UseAccount(5126)
+        UseAccount(15126)
         S.sip_username = "12$1001" : S.sip_password = "senha1001"
         S.sip_srtp = "Force" : S.audiocodec_pcmu = False : S.video_resolution = "VGA" : S.record_frame_rate = 20
         S.transfer_code = "*2"
@@ -257,7 +248,7 @@ Public Class StartTests
     <InlineData("sip_username", False)>
     <InlineData("sip_transport_type", False)>
     Public Sub Check_init_settings(missing As String, complete As Boolean)
-        UseAccount(5127)
+        UseAccount(15127)
         If missing <> "" Then S(missing) = If(missing = "sip_port", CObj(0), "")
         OnUi(Sub() Assert.Equal(complete, Phone.check_init_settings()))
     End Sub
@@ -271,7 +262,7 @@ Public Class StartTests
     <InlineData("PERS", "none", SOFTPHONE.PortSIP.TRANSPORT_TYPE.TRANSPORT_PERS, SOFTPHONE.PortSIP.SRTP_POLICY.SRTP_POLICY_NONE)>
     <InlineData("SCTP", "Force", SOFTPHONE.PortSIP.TRANSPORT_TYPE.TRANSPORT_UDP, SOFTPHONE.PortSIP.SRTP_POLICY.SRTP_POLICY_FORCE)>
     Public Sub Transport_and_srtp(transport As String, srtp As String, tt As SOFTPHONE.PortSIP.TRANSPORT_TYPE, ts As SOFTPHONE.PortSIP.SRTP_POLICY)
-        UseAccount(5128)
+        UseAccount(15128)
         S.sip_transport_type = transport : S.sip_srtp = srtp
         OnUi(Sub()
                  Phone.Show()
@@ -282,7 +273,7 @@ Public Class StartTests
     ' The video resolution setting as SetVideoResolution passes it (at the start, then on each change): an empty or
     ' unknown one is VGA.
     <Fact> Public Sub Video_resolution()
-        UseAccount(5129)
+        UseAccount(15129)
         S.video_resolution = "QVGA"
         OnUi(Sub()
                  Phone.Show()
@@ -298,7 +289,7 @@ Public Class StartTests
     ' The codec list UpdateAudioCodecs builds (at the start, then when a call needs it): the chosen ones in a fixed
     ' order, DTMF always last.
     <Fact> Public Sub Audio_codec_list()
-        UseAccount(5129)
+        UseAccount(15129)
         OnUi(Sub()
                  Phone.Show()
                  Assert.Equal("PCMU PCMA G729 ILBC GSM AMR G722 SPEEX G7221 OPUS DTMF", AudioCodecs())
@@ -318,8 +309,8 @@ Public Class StartTests
     <InlineData("1234", "Ramal 100 registrado")>
     <InlineData("errada", "Erro de registro")>
     Public Sub Registration_checked_by_the_pbx(password As String, message As String)
-        pbx = Sipp("reg_auth.xml", "-p 5130")
-        UseAccount(5130)
+        pbx = Sipp("reg_auth.xml", "-p 15130 -mp 16130")
+        UseAccount(15130)
         S.sip_password = password
         OnUi(Sub()
                  Phone.Show()

@@ -1,9 +1,9 @@
 ' Jobs 18, 20-26 (mute and volume, video, history, audio mode, device change, SIP log window, exit/minimize/tray,
-' window) and the rules they rest on. PBX on 127.0.0.1:5400 (media 6400).
+' window) and the rules they rest on. PBX on 127.0.0.1:15400 (media 16400).
 Public Class WindowTests
     Implements IDisposable
 
-    Private Const Port = 5400
+    Private Const Port = 15400
     Private pbx As Process
     Private ReadOnly devicesFile As String = IO.Path.Combine(Bin, "audio_devices.txt")
     Private ReadOnly historyFile As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SOFTPHONE", "call_history.txt")
@@ -36,12 +36,6 @@ Public Class WindowTests
 
     Private Function Line() As SOFTPHONE.Session
         Return Phone._CallSessions(Phone._CurrentlyLine)
-    End Function
-
-    ' What the PortSIP stand-in was told (it keeps it privately).
-    Private Function Told(what As String) As Object
-        Dim d = GetType(SOFTPHONE.PortSIP.PortSIPLib).GetField("_told", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Phone._sdkLib)
-        Return CType(d, Dictionary(Of String, Object))(what)
     End Function
 
     ' The SIP messages the PBX received and sent (-trace_msg; the newest file of its process id).
