@@ -49,10 +49,6 @@ Public Class CallTests
         WaitFor(Function() Popup.Visible, "toque")
     End Sub
 
-    Private Shared Sub Key(c As Char)
-        CallPrivate(Phone, "frm_softphone_KeyPress", Phone, New KeyPressEventArgs(c))
-    End Sub
-
     Private Shared Sub AssertMissed()
         Assert.Equal("Cliente", Phone.Call_history1.lbl_titulo.Text)
         Assert.Equal("200", Phone.Call_history1.lbl_subtitulo.Text)
@@ -66,7 +62,7 @@ Public Class CallTests
                  Clipboard.SetText("(20) 1-")
                  CallPrivate(f, "frm_softphone_KeyDown", f, New KeyEventArgs(Keys.Control Or Keys.V))
                  ClickOn(f.btn_key_2)
-                 Key("3"c)
+                 Press("3")
                  Assert.Equal("20123", f.lbl_display.Text)
                  ClickOn(f.img_chamar)
                  Assert.Equal("Chamando...", f.lbl_message.Text)
@@ -119,7 +115,7 @@ Public Class CallTests
                  Dim f = Up()
                  Dim p = Ring()
                  Ringing()
-                 If how = "Escape" Then Key(ChrW(Keys.Escape)) Else ClickOn(If(how = "popup", Popup.cmd_rejeitar, f.img_rejeitar))
+                 If how = "Escape" Then Press(ChrW(Keys.Escape)) Else ClickOn(If(how = "popup", Popup.cmd_rejeitar, f.img_rejeitar))
                  Assert.Equal("Chamada rejeitada", f.lbl_message.Text)
                  Assert.Equal("IDLE", State())
                  Assert.False(Popup.Visible)
@@ -183,7 +179,7 @@ Public Class CallTests
                      Phone.Show()
                  End If
                  Phone.lbl_display.Text = number
-                 Key(ChrW(Keys.Enter))
+                 Press(ChrW(Keys.Enter))
                  Assert.Equal(If(registered, "Informe o número", "O ramal não encontra-se registrado"), Phone.lbl_message.Text)
                  Assert.Equal("IDLE", State())
                  If registered Then Pump(300) : Assert.DoesNotContain("INVITE", SippLog(pbx))

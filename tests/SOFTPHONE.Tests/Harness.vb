@@ -70,6 +70,13 @@ Friend Module Harness
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' Types text on the softphone's keyboard, a key press for each character.
+    Public Sub Press(text As String)
+        For Each k In text
+            CallPrivate(Phone, "frm_softphone_KeyPress", Phone, New KeyPressEventArgs(k))
+        Next
+    End Sub
+
     ''' Calls a member that the program keeps private.
     Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
         Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)

@@ -20,12 +20,6 @@ Public Class LineTests
         Return Phone._CallSessions(i).wn_get_session_state()
     End Function
 
-    Private Sub Press(text As String)
-        For Each k In text
-            CallPrivate(Phone, "frm_softphone_KeyPress", Phone, New KeyPressEventArgs(k))
-        Next
-    End Sub
-
     ' Dials number on the keyboard; returns when the PBX has answered.
     Private Sub CallOut(number As String)
         Press(number & vbCr)

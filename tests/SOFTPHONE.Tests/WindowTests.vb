@@ -169,9 +169,7 @@ Public Class WindowTests
     <Fact> Public Sub Service_code_opens_the_sip_log()
         OnUi(Sub()
                  Start()
-                 For Each c In "#9#33284##" & ChrW(13)
-                     CallPrivate(Phone, "frm_softphone_KeyPress", Phone, New KeyPressEventArgs(c))
-                 Next
+                 Press("#9#33284##" & ChrW(13))
                  Dim log = SOFTPHONE.My.MyProject.Forms.frm_sip_log
                  Assert.True(log.Visible)
                  Assert.Equal("", Phone.lbl_display.Text)
