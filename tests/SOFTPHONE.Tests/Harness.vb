@@ -115,8 +115,10 @@ Friend Module Harness
     End Sub
 
     ''' Shows the softphone on the PBX at pbxPort and waits until it has registered.
-    Public Function StartPhone(pbxPort As Integer) As SOFTPHONE.frm_softphone
+    ''' setup, when given, changes the settings before the softphone starts.
+    Public Function StartPhone(pbxPort As Integer, Optional setup As Action = Nothing) As SOFTPHONE.frm_softphone
         UseAccount(pbxPort)
+        If setup IsNot Nothing Then setup()
         Dim f = Phone
         f.Show()
         WaitFor(Function() f.lbl_message.Text = "Ramal 100 registrado", "registro")
@@ -148,9 +150,10 @@ Friend Module Harness
         Return Sipp("pbx.xml", "-p " & port & " -mp " & mediaPort & " -rtp_echo")
     End Function
 
-    Public Function SippLog(p As Process) As String
+    ''' What SIPp logged (-trace_logs), or with kind "messages" every SIP message it sent and got (-trace_msg).
+    Public Function SippLog(p As Process, Optional kind As String = "logs") As String
         ' Process ids come round again: the newest log of that id is this process's.
-        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "*_" & p.Id & "_logs.log").OrderBy(AddressOf IO.File.GetLastWriteTimeUtc).LastOrDefault()
+        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "*_" & p.Id & "_" & kind & ".log").OrderBy(AddressOf IO.File.GetLastWriteTimeUtc).LastOrDefault()
         If f Is Nothing Then Return ""
         Using r As New IO.StreamReader(New IO.FileStream(f, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
             Return r.ReadToEnd()

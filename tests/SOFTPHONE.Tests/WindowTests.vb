@@ -22,10 +22,7 @@ Public Class WindowTests
     ' The PBX (logging every message it gets with -trace_msg) and the softphone registered on it; setup changes settings.
     Private Sub Start(Optional setup As Action = Nothing)
         pbx = Sipp("pbx.xml", "-p " & Port & " -mp " & (Port + 1000) & " -rtp_echo -trace_msg")
-        UseAccount(Port)
-        If setup IsNot Nothing Then setup()
-        Phone.Show()
-        WaitFor(Function() Phone.lbl_message.Text = "Ramal 100 registrado", "registro")
+        StartPhone(Port, setup)
     End Sub
 
     Private Sub Dial(number As String)
@@ -36,15 +33,6 @@ Public Class WindowTests
 
     Private Function Line() As SOFTPHONE.Session
         Return Phone._CallSessions(Phone._CurrentlyLine)
-    End Function
-
-    ' The SIP messages the PBX received and sent (-trace_msg; the newest file of its process id).
-    Private Function PbxMessages() As String
-        Dim f = IO.Directory.GetFiles(IO.Path.GetTempPath(), "*_" & pbx.Id & "_messages.log").OrderBy(AddressOf IO.File.GetLastWriteTimeUtc).LastOrDefault()
-        If f Is Nothing Then Return ""
-        Using r As New IO.StreamReader(New IO.FileStream(f, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
-            Return r.ReadToEnd()
-        End Using
     End Function
 
     <Fact> Public Sub Mute_and_volumes_reach_the_sdk()
@@ -73,7 +61,7 @@ Public Class WindowTests
         OnUi(Sub()
                  Start(Sub() S.enable_video_calls = True)
                  Dial("200")
-                 WaitFor(Function() PbxMessages().Contains("m=video "), "INVITE com vídeo") ' the PBX itself offers no video
+                 WaitFor(Function() SippLog(pbx, "messages").Contains("m=video "), "INVITE com vídeo") ' the PBX itself offers no video
                  ClickOn(Phone.img_chamar_video)
                  Assert.True(SOFTPHONE.My.MyProject.Forms.frm_video.Visible)
                  Assert.Equal(True, Told("send video " & Line().getSessionId()))
