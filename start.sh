@@ -2,6 +2,8 @@
 # Starts the softphone: builds it if needed, starts Xvfb when there is no DISPLAY, the PBX stand-in (SIPp on
 # 127.0.0.1:5060) and the provisioning stand-in (127.0.0.1:8095, newest version NEWEST_VERSION, default 1.0.0.0).
 cd "$(dirname "$0")"
+# The forms' font, "Microsoft Sans Serif", is taken from Liberation Sans (stubs/fonts).
+export FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"
 exe=src/bin/Debug/net48/SOFTPHONE.exe
 prov=stubs/provisioning/bin/Debug/net48/provisioning.exe
 [ -f "$exe" ] || dotnet build src/SOFTPHONE.vbproj -nologo -v q || exit 1

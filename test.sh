@@ -8,9 +8,12 @@ ls /usr/lib/libgdiplus.so* >/dev/null 2>&1 || need="$need libgdiplus"
 command -v Xvfb >/dev/null || need="$need xvfb"
 command -v sipp >/dev/null || need="$need sip-tester"
 command -v xdotool >/dev/null || need="$need xdotool"
+ls /usr/share/fonts/truetype/liberation/LiberationSans-Regular.ttf >/dev/null 2>&1 || need="$need fonts-liberation"
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need
 fi
+# The forms' font, "Microsoft Sans Serif", is taken from Liberation Sans (stubs/fonts).
+export FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"
 if [ -z "$DISPLAY" ]; then
   Xvfb :98 -screen 0 1280x1024x24 >/dev/null 2>&1 &
   trap "kill $! 2>/dev/null" EXIT

@@ -190,6 +190,14 @@ Friend Module Harness
         Return m(m.Count - 1).Groups(1).Value
     End Function
 
+    ''' Runs xdotool on the test's display; False when it has not finished in time (search --sync waits for a window).
+    Public Function Xdo(args As String, Optional seconds As Integer = 20) As Boolean
+        Dim p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
+        If p.WaitForExit(seconds * 1000) Then Return True
+        Kill(p)
+        Return False
+    End Function
+
     ''' Runs the program (bin of the test) as a process of its own, with data (a new folder when Nothing) as its
     ''' data and config folders, and this test's settings written where the program reads its user settings under
     ''' Mono. End in the program ends only that process.

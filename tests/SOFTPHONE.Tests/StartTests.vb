@@ -28,14 +28,6 @@ Public Class StartTests
         Return String.Join(" ", CType(Sdk("_audio"), IEnumerable(Of SOFTPHONE.PortSIP.AUDIOCODEC_TYPE)).Select(Function(c) c.ToString.Replace("AUDIOCODEC_", "")))
     End Function
 
-    ' Runs xdotool on the test's display; False when it has not finished in time (search --sync waits for a window).
-    Private Function Xdo(args As String, Optional seconds As Integer = 20) As Boolean
-        Dim p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
-        If p.WaitForExit(seconds * 1000) Then Return True
-        Kill(p)
-        Return False
-    End Function
-
     ' Job 1: about 2 s after it shows, the splash opens the e-mail setup when the settings are incomplete or the
     ' provisioning service refuses the account, else the softphone (no newer version here; see job 4 for that).
     <Theory>

@@ -1,10 +1,10 @@
 ' Jobs 18, 20-26 (mute and volume, video, history, audio mode, device change, SIP log window, exit/minimize/tray,
-' window) and the rules they rest on. PBX on 127.0.0.1:15400 (media 16400).
+' window) and the rules they rest on. PBX on 127.0.0.1:15400 (media 16400), provisioning stand-in on 8120.
 Public Class WindowTests
     Implements IDisposable
 
     Private Const Port = 15400
-    Private pbx As Process
+    Private pbx, prov, program As Process
     Private ReadOnly devicesFile As String = IO.Path.Combine(Bin, "audio_devices.txt")
     Private ReadOnly historyFile As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SOFTPHONE", "call_history.txt")
 
@@ -16,7 +16,9 @@ Public Class WindowTests
                      f.Hide()
                  Next
              End Sub)
-        Kill(pbx)
+        For Each p In {pbx, prov, program}
+            Kill(p)
+        Next
     End Sub
 
     ' The PBX (logging every message it gets with -trace_msg) and the softphone registered on it; setup changes settings.
@@ -166,8 +168,7 @@ Public Class WindowTests
              End Sub)
     End Sub
 
-    ' Exit itself (cmd_sair: unregister, then End) would end this test process, and a program run on its own cannot be
-    ' driven to it: under Mono's scaling img_menu lies outside the 300-pixel window, and Xvfb has no tray.
+    ' Exit itself (cmd_sair: unregister, then End) would end this test process: see Menu_exit_unregisters_and_ends.
     <Fact> Public Sub Exit_dialog_cancels_or_hides_to_the_tray()
         OnUi(Sub()
                  Start()
@@ -186,6 +187,22 @@ Public Class WindowTests
                  Assert.True(Phone.Visible)
                  Assert.True(Phone.tmr_session.Enabled)
              End Sub)
+    End Sub
+
+    ' Job 25 to its end, by mouse in a program run on its own: img_menu opens the menu, its Sair the dialog, and the
+    ' dialog's Sair unregisters (REGISTER with Expires: 0) and ends the program.
+    <Fact> Public Sub Menu_exit_unregisters_and_ends()
+        pbx = Sipp("pbx.xml", "-p " & Port & " -mp " & (Port + 1000) & " -trace_msg")
+        UseAccount(Port)
+        S.sip_username = "12$1001" : S.sip_password = "senha1001"
+        prov = StartProvisioning(8120, "1.0")
+        program = RunProgram()
+        WaitFor(Function() SippLog(pbx).Contains("REGISTER"), "o registro", 30)
+        Thread.Sleep(1000)
+        Assert.True(Xdo("search --sync --onlyvisible --name ""^Softphone ValsaNia$"" mousemove --window %1 285 85 click 1 sleep 1 mousemove_relative 60 144 click 1"), "o menu")
+        Assert.True(Xdo("search --sync --onlyvisible --name ^Sair$ mousemove --window %1 70 118 click 1"), "a pergunta")
+        Assert.True(program.WaitForExit(10000), "o programa não terminou")
+        WaitFor(Function() SippLog(pbx, "messages").Contains("Expires: 0"), "REGISTER com Expires: 0")
     End Sub
 
     <Fact> Public Sub Window_size_position_and_on_top_are_kept()
