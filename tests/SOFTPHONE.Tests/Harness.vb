@@ -145,9 +145,9 @@ Friend Module Harness
         Return p
     End Function
 
-    ''' The PBX stand-in (pbx.xml) on 127.0.0.1:port, its media echoed on mediaPort.
+    ''' The PBX stand-in (pbx.xml) on 127.0.0.1:port, its media echoed on mediaPort, logging every message (-trace_msg).
     Public Function StartPbx(port As Integer, mediaPort As Integer) As Process
-        Return Sipp("pbx.xml", "-p " & port & " -mp " & mediaPort & " -rtp_echo")
+        Return Sipp("pbx.xml", "-p " & port & " -mp " & mediaPort & " -rtp_echo -trace_msg")
     End Function
 
     ''' What SIPp logged (-trace_logs), or with kind "messages" every SIP message it sent and got (-trace_msg).

@@ -21,9 +21,9 @@ Public Class WindowTests
         Next
     End Sub
 
-    ' The PBX (logging every message it gets with -trace_msg) and the softphone registered on it; setup changes settings.
+    ' The PBX and the softphone registered on it; setup changes settings.
     Private Sub Start(Optional setup As Action = Nothing)
-        pbx = Sipp("pbx.xml", "-p " & Port & " -mp " & (Port + 1000) & " -rtp_echo -trace_msg")
+        pbx = StartPbx(Port, Port + 1000)
         StartPhone(Port, setup)
     End Sub
 
@@ -192,7 +192,7 @@ Public Class WindowTests
     ' Job 25 to its end, by mouse in a program run on its own: img_menu opens the menu, its Sair the dialog, and the
     ' dialog's Sair unregisters (REGISTER with Expires: 0) and ends the program.
     <Fact> Public Sub Menu_exit_unregisters_and_ends()
-        pbx = Sipp("pbx.xml", "-p " & Port & " -mp " & (Port + 1000) & " -trace_msg")
+        pbx = StartPbx(Port, Port + 1000)
         UseAccount(Port)
         S.sip_username = "12$1001" : S.sip_password = "senha1001"
         prov = StartProvisioning(8120, "1.0")
