@@ -80,11 +80,16 @@ Public Class frm_basic_settings
         Catch ex As Exception
 
         End Try
-        ' One Try covers all three boxes, so a failing mic index also skips the speaker and the
-        ' ring.
+        ' Each box has its own Try, so a failing mic index does not skip the speaker and the ring.
         Try
             cbx_audio_mic.SelectedIndex = My.Settings.audio_device_mic
+        Catch ex As Exception
+        End Try
+        Try
             cbx_audio_speaker.SelectedIndex = My.Settings.audio_device_speaker
+        Catch ex As Exception
+        End Try
+        Try
             cbx_audio_ring.SelectedIndex = My.Settings.audio_device_ring
         Catch ex As Exception
 

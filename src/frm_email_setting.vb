@@ -88,7 +88,7 @@ Public Class frm_email_setting
             lbl_email_validation.Text = "Por favor informe seu email"
         Else
             ' check if email is valid
-            Dim regexString As String = "^[a-z][a-z|0-9|]*([_][a-z|0-9]+)*([.][a-z|0-9]+([_][a-z|0-9]+)*)?@[a-z][a-z|0-9|]*\.([a-z][a-z|0-9]*(\.[a-z][a-z|0-9]*)?)$"
+            Dim regexString As String = "^[a-z0-9]+([_][a-z0-9]+)*([.][a-z0-9]+([_][a-z0-9]+)*)?@[a-z0-9][a-z0-9-]*\.([a-z][a-z0-9-]*(\.[a-z][a-z0-9]*)?)$"
             Dim checkLetters As Match = Regex.Match(txt_email.Text.Trim(), regexString, RegexOptions.IgnoreCase)
 
             ' check if is valid

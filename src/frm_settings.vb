@@ -143,10 +143,10 @@ Public Class frm_settings
         My.Settings.sip_display_name = txt_sip_displayname.Text
         My.Settings.sip_domain = txt_sip_domain.Text
         My.Settings.sip_password = txt_sip_password.Text
-        My.Settings.sip_port = txt_sip_port.Text
+        My.Settings.sip_port = Val(txt_sip_port.Text)
         My.Settings.sip_server = txt_sip_server.Text
         My.Settings.sip_username = txt_sip_username.Text
-        My.Settings.stun_port = txt_stun_port.Text
+        My.Settings.stun_port = Val(txt_stun_port.Text)
         My.Settings.stun_server = txt_stun_server.Text
         My.Settings.sip_transport_type = cbx_transport_type.Text
         My.Settings.sip_srtp = cbx_srtp.Text

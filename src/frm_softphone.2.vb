@@ -263,7 +263,7 @@ Partial Public Class frm_softphone
         _SIPInited = False ' Is the SDK is initialized
         _SIPLogined = False ' Is register to sip server is succeed
         _CurrentlyLine = 1 ' The current line session
-        ComboBoxLines.SelectedIndex = 1
+        ComboBoxLines.SelectedIndex = 0
 
         systemTray()
         startup_softphone()
@@ -308,7 +308,7 @@ Partial Public Class frm_softphone
         End If
 
         ' Choose the first line as the default line session
-        ComboBoxLines.SelectedIndex = 1
+        ComboBoxLines.SelectedIndex = 0
         _CurrentlyLine = 1
 
 
@@ -374,6 +374,7 @@ Partial Public Class frm_softphone
             ' numbers.
             list_ring_device.Add(wave_device_name)
         Next
+        nwave_device.Dispose()
 
     End Sub
 
@@ -396,7 +397,7 @@ Partial Public Class frm_softphone
         trk_speaker2.Value = speakerVolume
 
         '21/08/2015
-        _sdkLib.setMicVolume(speakerVolume)
+        _sdkLib.setSpeakerVolume(speakerVolume)
 
         Dim percent As Double = trk_speaker2.Value * 100 / trk_speaker2.Maximum
 

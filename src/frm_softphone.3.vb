@@ -109,7 +109,7 @@ Partial Public Class frm_softphone
         _SIPLogined = False
         _CurrentlyLine = 1
 
-        ComboBoxLines.SelectedIndex = 1
+        ComboBoxLines.SelectedIndex = 0
 
         systemTray()
         aways_on_top(My.Settings.app_aways_on_top)
@@ -118,7 +118,7 @@ Partial Public Class frm_softphone
     End Sub
 
 
-    Public Sub get_session_headers(ByVal signal As String)
+    Public Sub get_session_headers(ByVal signal As String, ByVal sessIndex As Integer)
         Dim signal_lines As String() = signal.Split(ControlChars.Cr)
         Dim str_header As String
         Dim suid As String()
@@ -127,7 +127,7 @@ Partial Public Class frm_softphone
             If key_value.Contains("CBX_UID") Then
                 str_header = key_value
                 suid = str_header.Split(":")
-                _CallSessions(_CurrentlyLine).setSessionUid(suid(1))
+                _CallSessions(sessIndex).setSessionUid(suid(1))
             End If
             add_debug_log("protocol --> " & key_value, LogType.Protocol)
         Next
@@ -277,7 +277,7 @@ Partial Public Class frm_softphone
                 _sdkLib.unHold(_CallSessions(sessIndex).getOriginCallSessionId())
                 _CallSessions(orig_sess).setHoldState(False)
                 _CurrentlyLine = orig_sess
-                ComboBoxLines.SelectedIndex = _CurrentlyLine - 1
+                Me.Invoke(New MethodInvoker(Sub() ComboBoxLines.SelectedIndex = _CurrentlyLine - 1))
                 log = "Linha selecionada: "
                 log = log & _CurrentlyLine.ToString
                 Me.Invoke(New MethodInvoker(Sub() add_sip_log(log)))
@@ -539,7 +539,7 @@ Partial Public Class frm_softphone
         log = "Received a SIGNAL message: "
         log = log & signaling.ToString
         Me.Invoke(New MethodInvoker(Sub()
-                                        get_session_headers(log)
+                                        get_session_headers(log, findSession(sessionId))
                                         add_sip_log(log)
                                     End Sub))
 
@@ -616,7 +616,7 @@ Partial Public Class frm_softphone
                                         Dim registter_error As String = "Erro de registro"
                                         add_sip_log(registter_error, 0)
                                     End Sub))
-        _SIPLogined = True
+        _SIPLogined = False
         Return 0
     End Function
     Public Function onRegisterSuccess(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal statusText As String, ByVal statusCode As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onRegisterSuccess

@@ -504,11 +504,12 @@ Partial Public Class frm_softphone
     ''' indice_linha is 0-based. Setting SelectedIndex runs the change handler first, which holds,
     ''' resumes or answers and updates _CurrentlyLine. The Select below then acts on the new line.
     ''' When the index is unchanged the handler does not run, so a ringing line is answered here
-    ''' instead.
+    ''' instead, and a SELECTED line is cleared.
     ''' </summary>
     Public Sub softphone_seleciona_linha(ByVal indice_linha As Integer, ByVal ton As Boolean)
         '****************
         softphone_idle_time_update()
+        Dim linha_anterior As Integer = _CurrentlyLine
         ComboBoxLines.SelectedIndex = indice_linha
         Dim msg = "Linha: " + (indice_linha + 1).ToString() + " selecionada "
         add_debug_log(msg, 0)
@@ -518,7 +519,13 @@ Partial Public Class frm_softphone
             Case "INCOMMING"
                 softphone_atender()
             Case "SELECTED"
-                softphone_limpar()
+                ' The change handler has just selected the new line; only the line that was already
+                ' current is cleared.
+                If _CurrentlyLine = linha_anterior Then
+                    softphone_limpar()
+                ElseIf ton Then
+                    start_dial_tone()
+                End If
             Case "IDLE"
                 ' Pressing an IDLE line selects it. Pressing an already SELECTED line clears it.
                 _CallSessions(_CurrentlyLine).wn_set_session_state("SELECTED")
@@ -572,7 +579,10 @@ Partial Public Class frm_softphone
             _CallSessions(_CurrentlyLine).reset()
             Dim msg_text = display_error_message(res)
             add_sip_log(msg_text, 0)
-
+            ' A call that could not be answered is not logged as answered; its ring and popup end.
+            hide_from_popup()
+            on_hangup()
+            Exit Sub
         End If
 
         Application.DoEvents()

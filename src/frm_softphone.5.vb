@@ -324,8 +324,9 @@ Partial Public Class frm_softphone
             ' Do unHold
             Dim ret As Integer = _sdkLib.unHold(_CallSessions(_CurrentlyLine).getSessionId())
             If ret <> 0 Then
-                _CallSessions(_CurrentlyLine).setHoldState(False)
-                _CallSessions(_CurrentlyLine).wn_set_session_state("UP")
+                ' The call stays on hold.
+                _CallSessions(_CurrentlyLine).setHoldState(True)
+                _CallSessions(_CurrentlyLine).wn_set_session_state("HOLD")
 
                 Dim speakString As String = "Linha " & _CurrentlyLine.ToString()
                 speakString &= ": Falha ao retornar chamada."

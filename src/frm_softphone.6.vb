@@ -555,6 +555,7 @@ Partial Public Class frm_softphone
             log_message = "Falha ao criar conferencia"
             add_sip_log(log_message, 0)
             CALL_CONFERENCE = False
+            img_call_conference.Image = img_lib_callconference_off.Image
 
 
         Else

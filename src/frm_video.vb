@@ -90,8 +90,9 @@ Public Class frm_video
         ' panel is 434x429, giving CInt(143.22)=143 by CInt(141.57)=142.
         Me.localVideoPanel.Width = CInt(Me.remoteVideoPanel.Width / 100 * 33)
         Me.localVideoPanel.Height = CInt(Me.remoteVideoPanel.Height / 100 * 33)
-        Me.localVideoPanel.Top = Me.remoteVideoPanel.Top + (Me.remoteVideoPanel.Height - Me.localVideoPanel.Height)
-        Me.localVideoPanel.Left = Me.remoteVideoPanel.Left + (Me.remoteVideoPanel.Width - Me.localVideoPanel.Width)
+        ' The preview is a child of the remote panel, so its corner is in the panel's coordinates.
+        Me.localVideoPanel.Top = Me.remoteVideoPanel.Height - Me.localVideoPanel.Height
+        Me.localVideoPanel.Left = Me.remoteVideoPanel.Width - Me.localVideoPanel.Width
     End Sub
 #End Region
 End Class

@@ -161,6 +161,9 @@ Public Class LineTests
         Start()
         OnUi(Sub()
                  Phone.softphone_seleciona_linha(current - 1, False)
+                 Assert.Equal("SELECTED", Line(current))
+                 Phone.softphone_seleciona_linha(current - 1, False) ' a second press clears the line
+                 Assert.Equal("IDLE", Line(current))
                  For i = 1 To busy.Length
                      If busy(i - 1) = "U"c Then Phone._CallSessions(i).setSessionState(True) Else Phone._CallSessions(i).setRecvCallState(True)
                  Next

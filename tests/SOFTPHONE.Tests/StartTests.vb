@@ -107,7 +107,8 @@ Public Class StartTests
     <InlineData("ramal1001@exemplo.com.br", True)>
     <InlineData(" Joao_Silva.Souza@Empresa.com ", True)>
     <InlineData("joao@exemplo", False)>
-    <InlineData("1joao@exemplo.com", False)>
+    <InlineData("1001@minha-empresa.com.br", True)>
+    <InlineData("jo|ao@exemplo.com", False)>
     <InlineData("joao.silva.souza@exemplo.com", False)>
     <InlineData("joao silva@exemplo.com", False)>
     <InlineData("joao@@exemplo.com", False)>
@@ -194,13 +195,13 @@ Public Class StartTests
                  f.txt_sip_port.Text = "15125" : f.txt_sip_username.Text = "101" : f.txt_sip_authname.Text = "101"
                  f.cbx_transport_type.Text = "TCP" : f.cbx_srtp.Text = "Prefer" : f.cbx_video_resolution.Text = "VGA"
                  f.chk_audiocodec_pcmu.Checked = False : f.chk_audiocodec_g729.Checked = False
-                 f.txt_transfer_code.Text = "*7"
+                 f.txt_transfer_code.Text = "*7" : f.txt_stun_port.Text = ""
                  ClickOn(f.cmdSaveSettings)
                  WaitFor(Function() p.lbl_message.Text = "Ramal 101 registrado", "o registro no novo servidor")
                  Assert.Contains("sip:101@", SippLog(pbx2))
                  Assert.Contains("Expires: 0", SippLog(pbx))
                  S.Reload()
-                 Assert.Equal({"15125", "101", "TCP", "Prefer", "VGA", "False", "*7"}, {CStr(S.sip_port), S.sip_username, S.sip_transport_type, S.sip_srtp, S.video_resolution, CStr(S.audiocodec_pcmu), S.transfer_code})
+                 Assert.Equal({"15125", "101", "TCP", "Prefer", "VGA", "False", "*7", "0"}, {CStr(S.sip_port), S.sip_username, S.sip_transport_type, S.sip_srtp, S.video_resolution, CStr(S.audiocodec_pcmu), S.transfer_code, CStr(S.stun_port)})
                  Assert.Equal(CObj(SOFTPHONE.PortSIP.TRANSPORT_TYPE.TRANSPORT_TCP), Told("transport"))
                  Assert.Equal("PCMA ILBC GSM AMR G722 SPEEX G7221 OPUS DTMF", AudioCodecs())
              End Sub)

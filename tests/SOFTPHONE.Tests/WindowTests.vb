@@ -65,7 +65,9 @@ Public Class WindowTests
                  Dial("200")
                  WaitFor(Function() SippLog(pbx, "messages").Contains("m=video "), "INVITE com vídeo") ' the PBX itself offers no video
                  ClickOn(Phone.img_chamar_video)
-                 Assert.True(SOFTPHONE.My.MyProject.Forms.frm_video.Visible)
+                 Dim v = SOFTPHONE.My.MyProject.Forms.frm_video
+                 Assert.True(v.Visible)
+                 Assert.Equal({v.remoteVideoPanel.Width, v.remoteVideoPanel.Height}, {v.localVideoPanel.Right, v.localVideoPanel.Bottom}) ' the preview in the corner
                  Assert.Equal(True, Told("send video " & Line().getSessionId()))
                  SOFTPHONE.My.MyProject.Forms.frm_video.Hide()
                  ClickOn(Phone.img_video_form)
