@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The state of one line, kept as the 21 strings of the columns of frm_softphone's grid
-''' lbl_test_call_conference (0 line ... 20 conference); flags are "True" / "False".
+''' dgv_call_sessions (0 line ... 20 conference); flags are "True" / "False".
 ''' </summary>
 Public Class Session
     Dim s As String()
@@ -66,10 +66,10 @@ Public Class Session
         video = v
     End Sub
 
-    Public Function hasEarlyMeida() As Boolean
+    Public Function hasEarlyMedia() As Boolean
         Return early
     End Function
-    Public Sub setEarlyMeida(ByVal v As Boolean)
+    Public Sub setEarlyMedia(ByVal v As Boolean)
         early = v
     End Sub
 

@@ -64,9 +64,9 @@ Public Class frm_basic_settings
     End Sub
     Private Sub frm_basic_settings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         update_audio_devices()
-        load_sip_settigns()
+        load_sip_settings()
     End Sub
-    Private Sub load_sip_settigns()
+    Private Sub load_sip_settings()
         Try
             Dim _Arry() As String
 
@@ -95,11 +95,11 @@ Public Class frm_basic_settings
 
         End Try
     End Sub
-    Private Sub save_sip_settigns()
+    Private Sub save_sip_settings()
         My.Settings.sip_port = 5060
         My.Settings.sip_transport_type = "UDP"
         My.Settings.sip_server = _a_decode(_b_decode(__a_k_s), _a_k, _a_iK)
-        ' Joined with "$" so load_sip_settigns can split it back. A "$" inside the prefix would
+        ' Joined with "$" so load_sip_settings can split it back. A "$" inside the prefix would
         ' shift the parts.
         My.Settings.sip_username = txt_prefix.Text & "$" & txt_username.Text
         My.Settings.sip_auth_name = txt_prefix.Text & "$" & txt_username.Text
@@ -139,7 +139,7 @@ Public Class frm_basic_settings
         End If
 
         ' Saved first so the new values are in My.Settings before the phone re-registers.
-        save_sip_settigns()
+        save_sip_settings()
         Me.Hide()
         frm_softphone.set_name_label()
         frm_softphone.deRegisterFromServer()

@@ -45,7 +45,7 @@ Public Class frm_settings
     End Sub
 
 
-    Private Sub load_sip_settigns()
+    Private Sub load_sip_settings()
         txt_sip_authname.Text = My.Settings.sip_auth_name
         txt_sip_displayname.Text = My.Settings.sip_display_name
         txt_sip_domain.Text = My.Settings.sip_domain
@@ -136,7 +136,7 @@ Public Class frm_settings
         txt_transfer_code.Text = My.Settings.transfer_code
 
     End Sub
-    Private Sub save_sip_settigns()
+    Private Sub save_sip_settings()
 
 
         My.Settings.sip_auth_name = txt_sip_authname.Text
@@ -313,7 +313,7 @@ Public Class frm_settings
     Private Sub cmdSaveSettings_Click(sender As Object, e As System.EventArgs) Handles cmdSaveSettings.Click
 
 
-        save_sip_settigns()
+        save_sip_settings()
 
         Me.Hide()
 
@@ -369,7 +369,7 @@ Public Class frm_settings
 
     End Sub
     ''' <summary>
-    ''' The combo lists are filled before load_sip_settigns runs. The index and text selections
+    ''' The combo lists are filled before load_sip_settings runs. The index and text selections
     ''' there need those items to be present already.
     ''' </summary>
     Private Sub frm_settings_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -478,7 +478,7 @@ Public Class frm_settings
         End Try
 
 
-        load_sip_settigns()
+        load_sip_settings()
 
     End Sub
 

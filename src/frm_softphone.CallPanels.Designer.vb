@@ -18,7 +18,7 @@ Partial Class frm_softphone
     Friend WithEvents PictureBox20 As System.Windows.Forms.PictureBox
     Friend WithEvents img_video_form As System.Windows.Forms.PictureBox
     Friend WithEvents lbl_cfw As System.Windows.Forms.Label
-    Friend WithEvents lbl_from_size As System.Windows.Forms.Label
+    Friend WithEvents lbl_form_size As System.Windows.Forms.Label
     Friend WithEvents btn_line_1 As System.Windows.Forms.Button
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox

@@ -462,7 +462,7 @@ Partial Public Class frm_softphone
             _CallSessions(_CurrentlyLine).reset()
             Dim msg_text = "Chamada Rejeitada"
             add_sip_log(msg_text, 0)
-            hide_from_popup()
+            hide_frm_popup()
             Exit Sub
         ElseIf (_CallSessions(_CurrentlyLine).getSessionState) Then
             _sdkLib.hangUp(_CallSessions(_CurrentlyLine).getSessionId)
@@ -471,7 +471,7 @@ Partial Public Class frm_softphone
             add_sip_log(msg_text, 0)
             on_hangup()
             softphone_parar_video()
-            hide_from_popup()
+            hide_frm_popup()
             ' The microphone is unmuted only when no line is still connected, so mute carries over
             ' to other calls.
             If Me.APP_MUTE_MIC Then
@@ -487,7 +487,7 @@ Partial Public Class frm_softphone
         img_key_pad.BringToFront()
 
         clean_display = True
-        hide_from_popup()
+        hide_frm_popup()
 
     End Sub
 
@@ -580,7 +580,7 @@ Partial Public Class frm_softphone
             Dim msg_text = display_error_message(res)
             add_sip_log(msg_text, 0)
             ' A call that could not be answered is not logged as answered; its ring and popup end.
-            hide_from_popup()
+            hide_frm_popup()
             on_hangup()
             Exit Sub
         End If
@@ -604,7 +604,7 @@ Partial Public Class frm_softphone
         End If
 
         add_call_history("ATENDIDA", caller_id_clean, cid_line)
-        hide_from_popup()
+        hide_frm_popup()
         '********************
         My.Computer.Audio.Stop()
         incoming_answer()
@@ -641,7 +641,7 @@ Partial Public Class frm_softphone
         add_call_history("PERDIDA", caller_id_clean, cid_line)
 
         _CallSessions(_CurrentlyLine).reset()
-        hide_from_popup()
+        hide_frm_popup()
         pnl_chamar.BringToFront()
         img_key_pad.BringToFront()
         Dim msg_text = "Chamada rejeitada"
@@ -801,7 +801,7 @@ Partial Public Class frm_softphone
         ' The session grid is used only when the form is wider than 400 px. It is cleared and
         ' refilled with every line's fields on each tick.
         If Me.Width > 400 Then
-            lbl_test_call_conference.Rows.Clear()
+            dgv_call_sessions.Rows.Clear()
         End If
 
         For cs As Integer = 1 To 6
@@ -814,7 +814,7 @@ Partial Public Class frm_softphone
 
                 Case "IDLE"
 
-                    Call seLinetButtonIdle(cs)
+                    Call setLineButtonIdle(cs)
 
                     If cs = _CurrentlyLine Then
                         ' A panel is brought forward only when more than one control sits above
@@ -826,7 +826,7 @@ Partial Public Class frm_softphone
                     End If
 
                 Case "SELECTED"
-                    Call seLinetButtonBusy(cs)
+                    Call setLineButtonBusy(cs)
                     If cs = _CurrentlyLine Then
                         If get_object_layer(pnl_chamar) > 1 Then
                             pnl_chamar.BringToFront()
@@ -835,12 +835,12 @@ Partial Public Class frm_softphone
                         ' Only the current line may stay SELECTED. Any other line is set back to
                         ' IDLE.
                         _CallSessions(cs).wn_set_session_state("IDLE")
-                        Call seLinetButtonIdle(cs)
+                        Call setLineButtonIdle(cs)
                     End If
 
                 Case "INCOMMING"
 
-                    Call seLinetButtonRinging(cs)
+                    Call setLineButtonRinging(cs)
                     If cs = _CurrentlyLine Then
                         If get_object_layer(pnl_atender) > 1 Then
                             pnl_atender.BringToFront()
@@ -848,7 +848,7 @@ Partial Public Class frm_softphone
                     End If
 
                 Case "UP"
-                    Call seLinetButtonBusy(cs)
+                    Call setLineButtonBusy(cs)
                     If cs = _CurrentlyLine Then
                         If get_object_layer(pnl_desligar) > 1 Then
                             pnl_desligar.BringToFront()
@@ -857,7 +857,7 @@ Partial Public Class frm_softphone
 
                 Case "HOLD"
 
-                    Call seLinetButtonHold(cs)
+                    Call setLineButtonHold(cs)
                     If cs = _CurrentlyLine Then
 
                         If get_object_layer(pnl_despausar) > 1 Then
@@ -879,7 +879,7 @@ Partial Public Class frm_softphone
 
 
             If Me.Width > 400 Then
-                lbl_test_call_conference.Rows.Add(call_sessions)
+                dgv_call_sessions.Rows.Add(call_sessions)
             End If
 
         Next

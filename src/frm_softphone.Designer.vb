@@ -29,10 +29,10 @@ Partial Class frm_softphone
         Me.lbl_message = New System.Windows.Forms.Label()
         Me.lbl_dnd = New System.Windows.Forms.Label()
         Me.lbl_aa = New System.Windows.Forms.Label()
-        Me.cmd_tranfer = New System.Windows.Forms.Button()
+        Me.cmd_transfer = New System.Windows.Forms.Button()
         Me.ComboBoxLines = New System.Windows.Forms.ComboBox()
         Me.tmr_session = New System.Windows.Forms.Timer(Me.components)
-        Me.lbl_test_call_conference = New System.Windows.Forms.DataGridView()
+        Me.dgv_call_sessions = New System.Windows.Forms.DataGridView()
         Me.Linha = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.callerId = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.callerIdName = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -149,7 +149,7 @@ Partial Class frm_softphone
         Me.img_conferencia_2 = New System.Windows.Forms.PictureBox()
         Me.img_conferencia = New System.Windows.Forms.PictureBox()
         Me.img_header = New System.Windows.Forms.PictureBox()
-        Me.lbl_from_size = New System.Windows.Forms.Label()
+        Me.lbl_form_size = New System.Windows.Forms.Label()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.img_lib_keypad = New System.Windows.Forms.PictureBox()
@@ -224,7 +224,7 @@ Partial Class frm_softphone
         Me.mnu_abrir = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnu_tray_sair = New System.Windows.Forms.ToolStripMenuItem()
         Me.pnl_keyboard.SuspendLayout()
-        CType(Me.lbl_test_call_conference, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgv_call_sessions, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.img_minimizar, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.img_config, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel2.SuspendLayout()
@@ -596,17 +596,17 @@ Partial Class frm_softphone
         Me.lbl_aa.Text = "aa"
         Me.lbl_aa.Visible = False
         '
-        'cmd_tranfer
+        'cmd_transfer
         '
-        Me.cmd_tranfer.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.cmd_tranfer.ForeColor = System.Drawing.Color.SteelBlue
-        Me.cmd_tranfer.Location = New System.Drawing.Point(957, 57)
-        Me.cmd_tranfer.Name = "cmd_tranfer"
-        Me.cmd_tranfer.Size = New System.Drawing.Size(76, 24)
-        Me.cmd_tranfer.TabIndex = 1
-        Me.cmd_tranfer.TabStop = False
-        Me.cmd_tranfer.Text = "Transferir"
-        Me.cmd_tranfer.UseVisualStyleBackColor = True
+        Me.cmd_transfer.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmd_transfer.ForeColor = System.Drawing.Color.SteelBlue
+        Me.cmd_transfer.Location = New System.Drawing.Point(957, 57)
+        Me.cmd_transfer.Name = "cmd_transfer"
+        Me.cmd_transfer.Size = New System.Drawing.Size(76, 24)
+        Me.cmd_transfer.TabIndex = 1
+        Me.cmd_transfer.TabStop = False
+        Me.cmd_transfer.Text = "Transferir"
+        Me.cmd_transfer.UseVisualStyleBackColor = True
         '
         'ComboBoxLines
         '
@@ -620,7 +620,7 @@ Partial Class frm_softphone
         '
         Me.tmr_session.Interval = 125
         '
-        'lbl_test_call_conference
+        'dgv_call_sessions
         '
         DataGridViewCellStyle117.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle117.BackColor = System.Drawing.SystemColors.Control
@@ -629,9 +629,9 @@ Partial Class frm_softphone
         DataGridViewCellStyle117.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle117.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle117.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.lbl_test_call_conference.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle117
-        Me.lbl_test_call_conference.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.lbl_test_call_conference.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Linha, Me.callerId, Me.callerIdName, Me.callDST, Me.callStart, Me.callWay, Me.Count, Me.vCodec, Me.ACodec, Me.sessionId, Me.HoldState, Me.State, Me.recvState, Me.OSId, Me.isRefer, Me.dmID, Me.oDmId, Me.cbx_uid, Me.cbx_ura, Me.session_state, Me.conference})
+        Me.dgv_call_sessions.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle117
+        Me.dgv_call_sessions.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv_call_sessions.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Linha, Me.callerId, Me.callerIdName, Me.callDST, Me.callStart, Me.callWay, Me.Count, Me.vCodec, Me.ACodec, Me.sessionId, Me.HoldState, Me.State, Me.recvState, Me.OSId, Me.isRefer, Me.dmID, Me.oDmId, Me.cbx_uid, Me.cbx_ura, Me.session_state, Me.conference})
         DataGridViewCellStyle118.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle118.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle118.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -639,11 +639,11 @@ Partial Class frm_softphone
         DataGridViewCellStyle118.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle118.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle118.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.lbl_test_call_conference.DefaultCellStyle = DataGridViewCellStyle118
-        Me.lbl_test_call_conference.Location = New System.Drawing.Point(505, 177)
-        Me.lbl_test_call_conference.Name = "lbl_test_call_conference"
-        Me.lbl_test_call_conference.Size = New System.Drawing.Size(959, 268)
-        Me.lbl_test_call_conference.TabIndex = 54
+        Me.dgv_call_sessions.DefaultCellStyle = DataGridViewCellStyle118
+        Me.dgv_call_sessions.Location = New System.Drawing.Point(505, 177)
+        Me.dgv_call_sessions.Name = "dgv_call_sessions"
+        Me.dgv_call_sessions.Size = New System.Drawing.Size(959, 268)
+        Me.dgv_call_sessions.TabIndex = 54
         '
         'Linha
         '
@@ -1881,17 +1881,17 @@ Partial Class frm_softphone
         Me.img_header.TabIndex = 60
         Me.img_header.TabStop = False
         '
-        'lbl_from_size
+        'lbl_form_size
         '
-        Me.lbl_from_size.AutoSize = True
-        Me.lbl_from_size.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lbl_from_size.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_from_size.ForeColor = System.Drawing.Color.SteelBlue
-        Me.lbl_from_size.Location = New System.Drawing.Point(1104, 53)
-        Me.lbl_from_size.Name = "lbl_from_size"
-        Me.lbl_from_size.Size = New System.Drawing.Size(76, 13)
-        Me.lbl_from_size.TabIndex = 95
-        Me.lbl_from_size.Text = ">> 555010000"
+        Me.lbl_form_size.AutoSize = True
+        Me.lbl_form_size.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_form_size.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_form_size.ForeColor = System.Drawing.Color.SteelBlue
+        Me.lbl_form_size.Location = New System.Drawing.Point(1104, 53)
+        Me.lbl_form_size.Name = "lbl_form_size"
+        Me.lbl_form_size.Size = New System.Drawing.Size(76, 13)
+        Me.lbl_form_size.TabIndex = 95
+        Me.lbl_form_size.Text = ">> 555010000"
         '
         'PictureBox3
         '
@@ -2626,7 +2626,7 @@ Partial Class frm_softphone
         Me.Controls.Add(Me.img_lib_btn_config_over)
         Me.Controls.Add(Me.Panel6)
         Me.Controls.Add(Me.Panel5)
-        Me.Controls.Add(Me.lbl_test_call_conference)
+        Me.Controls.Add(Me.dgv_call_sessions)
         Me.Controls.Add(Me.lbl_codec)
         Me.Controls.Add(Me.img_lib_pause_on)
         Me.Controls.Add(Me.img_atender_2)
@@ -2651,12 +2651,12 @@ Partial Class frm_softphone
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.img_lib_play)
         Me.Controls.Add(Me.PictureBox3)
-        Me.Controls.Add(Me.lbl_from_size)
+        Me.Controls.Add(Me.lbl_form_size)
         Me.Controls.Add(Me.img_sair)
         Me.Controls.Add(Me.img_minimizar)
         Me.Controls.Add(Me.img_aways_on_top)
         Me.Controls.Add(Me.img_config)
-        Me.Controls.Add(Me.cmd_tranfer)
+        Me.Controls.Add(Me.cmd_transfer)
         Me.Controls.Add(Me.txt_keep_focus)
         Me.Controls.Add(Me.txt_log)
         Me.Controls.Add(Me.ComboBoxLines)
@@ -2671,7 +2671,7 @@ Partial Class frm_softphone
         Me.Text = "img_atender_2"
         Me.TopMost = True
         Me.pnl_keyboard.ResumeLayout(False)
-        CType(Me.lbl_test_call_conference, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgv_call_sessions, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.img_minimizar, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.img_config, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel2.ResumeLayout(False)

@@ -3,10 +3,10 @@ Partial Class frm_softphone
 
     Friend WithEvents lbl_message As System.Windows.Forms.Label
     Friend WithEvents lbl_display As System.Windows.Forms.Label
-    Friend WithEvents cmd_tranfer As System.Windows.Forms.Button
+    Friend WithEvents cmd_transfer As System.Windows.Forms.Button
     Friend WithEvents ComboBoxLines As System.Windows.Forms.ComboBox
     Friend WithEvents tmr_session As System.Windows.Forms.Timer
-    Friend WithEvents lbl_test_call_conference As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv_call_sessions As System.Windows.Forms.DataGridView
     Friend WithEvents lbl_calltime As System.Windows.Forms.Label
     Friend WithEvents lbl_codec As System.Windows.Forms.Label
     Friend WithEvents img_minimizar As System.Windows.Forms.PictureBox

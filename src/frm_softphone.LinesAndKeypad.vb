@@ -72,7 +72,7 @@ Partial Public Class frm_softphone
 
 
     '    BOTOES DE LINHAS ===============================================
-    Private Sub seLinetButtonHold(ByVal line As Integer)
+    Private Sub setLineButtonHold(ByVal line As Integer)
 
         'exibir estados da chamada
         Select Case line
@@ -127,7 +127,7 @@ Partial Public Class frm_softphone
     End Sub
 
 
-    Private Sub seLinetButtonRinging(ByVal line As Integer)
+    Private Sub setLineButtonRinging(ByVal line As Integer)
         'exibir estados da chamada
         Select Case line
             Case 1
@@ -176,7 +176,7 @@ Partial Public Class frm_softphone
         End Select
     End Sub
 
-    Private Sub seLinetButtonIdle(ByVal line As Integer)
+    Private Sub setLineButtonIdle(ByVal line As Integer)
 
         'exibir estados da chamada
         Select Case line
@@ -201,7 +201,7 @@ Partial Public Class frm_softphone
         End Select
     End Sub
 
-    Private Sub seLinetButtonBusy(ByVal line As Integer)
+    Private Sub setLineButtonBusy(ByVal line As Integer)
 
         'exibir estados da chamada
         Select Case line
@@ -433,7 +433,7 @@ Partial Public Class frm_softphone
         End If
     End Sub
 
-    Friend Sub hide_from_popup()
+    Friend Sub hide_frm_popup()
         frm_popup_call.Hide()
     End Sub
 
@@ -839,7 +839,7 @@ Partial Public Class frm_softphone
                     Me.tmr_form_rezise.Enabled = False
                     My.Settings.app_sf_size = Me.Height
                     My.Settings.Save()
-                    lbl_from_size.Text = Me.Height.ToString
+                    lbl_form_size.Text = Me.Height.ToString
                 Else
                     Me.Height = Me.Height - rezise_inc
                 End If
@@ -852,7 +852,7 @@ Partial Public Class frm_softphone
                 If dif <= rezise_inc Then
                     Me.Height = FRM_SET_HEIGH
                     Me.tmr_form_rezise.Enabled = False
-                    lbl_from_size.Text = Me.Height.ToString
+                    lbl_form_size.Text = Me.Height.ToString
                     My.Settings.app_sf_size = Me.Height
                     My.Settings.Save()
                 Else

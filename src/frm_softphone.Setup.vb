@@ -693,12 +693,11 @@ Partial Public Class frm_softphone
                 Dim stun_port As Integer = My.Settings.stun_port
                 Dim stun_server As String = My.Settings.stun_server
 
-                Dim LOCAL_SIP_PORT As Integer = 0
+                Dim outbound_server_port As Integer = 0
                 Dim outboundServer As String = ""
                 ' Random.Next(1000, 5000) excludes the upper bound, so this yields 5000 to 8999; a
-                ' draw of 1234 gives 5234. A fresh value is drawn on every startup, and it goes in
-                ' the argument the inline comment labels local SIP port.
-                Dim RTP_PORT As Integer = New Random().Next(1000, 5000) + 4000
+                ' draw of 1234 gives 5234. A fresh value is drawn on every startup.
+                Dim local_sip_port As Integer = New Random().Next(1000, 5000) + 4000
                 Dim strSDKLocalIP = getLocalIP()
 
                 ret = _sdkLib.setUser(
@@ -707,14 +706,14 @@ Partial Public Class frm_softphone
              sip_auth_name, ' auth name                                      
              sip_password, ' password                                        
              "0.0.0.0", ' local ip address                                   
-             RTP_PORT, ' local SIP port                                      
+             local_sip_port, ' local SIP port                                
              sip_domain, ' user domain                                       
              sip_server, ' SIP server                                        
              sip_port, ' SIP server port                                     
              stun_server, ' stun server                                      
              stun_port, ' stun port                                          
              outboundServer, ' outbound server                 
-             LOCAL_SIP_PORT
+             outbound_server_port
                     )
 
 

@@ -101,7 +101,7 @@ Partial Public Class frm_softphone
             _CallSessions(i) = New Session()
             _CallSessions(i).reset()
             line = "Linha " & i
-            seLinetButtonIdle(i)
+            setLineButtonIdle(i)
             ComboBoxLines.Items.Add(line)
         Next
 
@@ -237,7 +237,7 @@ Partial Public Class frm_softphone
         Me.Invoke(New MethodInvoker(Sub() on_hangup()))
         Me.Invoke(New MethodInvoker(Sub() softphone_parar_video()))
         Me.Invoke(New MethodInvoker(Sub() bringPanelToFront(1)))
-        Me.Invoke(New MethodInvoker(Sub() hide_from_popup()))
+        Me.Invoke(New MethodInvoker(Sub() hide_frm_popup()))
 
         Return 0
     End Function
@@ -293,7 +293,7 @@ Partial Public Class frm_softphone
         Dim block_state As Boolean
         Dim video_acept As Boolean
 
-        Const _To As String = "SELECTED"
+        Const SELECTED_STATE As String = "SELECTED"
 
         Dim act_lines As Integer = count_active_channels()
         If act_lines = 0 Then
@@ -303,7 +303,7 @@ Partial Public Class frm_softphone
         '// Find out a line for new income call
         Dim sessIndex As Integer = -1
         For i = 1 To 6 Step 1
-            If _CallSessions(i).getSessionState() = False AndAlso _CallSessions(i).getRecvCallState() = False AndAlso _CallSessions(i).wn_get_session_state() <> _To Then
+            If _CallSessions(i).getSessionState() = False AndAlso _CallSessions(i).getRecvCallState() = False AndAlso _CallSessions(i).wn_get_session_state() <> SELECTED_STATE Then
                 sessIndex = i
                 _CallSessions(i).setRecvCallState(True)
                 _CallSessions(i).wn_set_session_state("INCOMMING")
@@ -376,7 +376,7 @@ Partial Public Class frm_softphone
         If sessIndex = -1 Then
             Return 0
         End If
-        If _CallSessions(sessIndex).hasEarlyMeida() = False Then
+        If _CallSessions(sessIndex).hasEarlyMedia() = False Then
             '// This example will use 180 ringing bachker
         End If
         Me.Invoke(New MethodInvoker(Sub() add_sip_log(log)))
@@ -405,14 +405,14 @@ Partial Public Class frm_softphone
         If existsEarlyMedia Then
 
             '// 183 with SDP
-            '// need to playback the EarlyMeida(Ringing)
+            '// need to playback the EarlyMedia(Ringing)
 
         Else
 
             '// There is no Early Media from caller.
 
         End If
-        _CallSessions(sessIndex).setEarlyMeida(existsEarlyMedia)
+        _CallSessions(sessIndex).setEarlyMedia(existsEarlyMedia)
 
         Return 0
     End Function

@@ -144,7 +144,7 @@ Partial Public Class frm_softphone
 
     Sub incoming_answer()
         stop_ring_phone()
-        hide_from_popup()
+        hide_frm_popup()
         bringPanelToFront(3)
     End Sub
 
