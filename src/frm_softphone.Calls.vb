@@ -149,7 +149,7 @@ Partial Public Class frm_softphone
     Public Sub seleciona_linha_livre()
         If _CallSessions(_CurrentlyLine).wn_get_session_state = "SELECTED" Then Exit Sub
         Dim linha_selecionada = -1
-        For i = 1 To 6
+        For i = LINE_BASE To MAX_LINES
             If _CallSessions(i).getSessionState = False AndAlso _CallSessions(i).getRecvCallState = False AndAlso _CallSessions(i).wn_get_session_state <> "SELECTED" Then
                 softphone_seleciona_linha(i - 1, False)
                 Exit For
@@ -682,7 +682,7 @@ Partial Public Class frm_softphone
         Dim active_channels As Integer
         active_channels = 0
 
-        For num_linha As Integer = 1 To 6
+        For num_linha As Integer = LINE_BASE To MAX_LINES
             Dim session As String()
             session = _CallSessions(num_linha).wn_get_session
             If session(11) = "True" Or session(12) = True Or session(19) = "SELECTED" Then
@@ -704,7 +704,7 @@ Partial Public Class frm_softphone
         Dim active_channels As Integer
         active_channels = 0
 
-        For num_linha As Integer = 1 To 6
+        For num_linha As Integer = LINE_BASE To MAX_LINES
             Dim session As String()
             session = _CallSessions(num_linha).wn_get_session
             If session(11) = "True" Then
@@ -804,7 +804,7 @@ Partial Public Class frm_softphone
             dgv_call_sessions.Rows.Clear()
         End If
 
-        For cs As Integer = 1 To 6
+        For cs As Integer = LINE_BASE To MAX_LINES
 
             Dim call_sessions As String()
             call_sessions = _CallSessions(cs).wn_get_session

@@ -15,7 +15,7 @@ Partial Public Class frm_softphone
     ''' The array holds indices 0 to 6, but every loop here runs 1 to 6; slot 0 is never read in
     ''' this file.
     ''' </summary>
-    Friend _CallSessions(6) As Session ' lines
+    Friend _CallSessions(MAX_LINES) As Session ' lines
 
     Dim SESSION_COUNTER As Double = 0
     Public SF_IS_RINGING As Boolean = False
@@ -117,7 +117,7 @@ Partial Public Class frm_softphone
         findSession = _CurrentlyLine
         ' An unknown sessionId is not reported: it falls back to _CurrentlyLine, so callers cannot
         ' tell a miss from a match on the current line.
-        For i = 1 To 6
+        For i = LINE_BASE To MAX_LINES
             If (_CallSessions(i).getSessionId() = sessionId) Then
                 findSession = i
                 Exit For
@@ -280,7 +280,7 @@ Partial Public Class frm_softphone
 
         ' Ringing inbound calls are rejected with SIP 486 Busy Here and established calls are hung
         ' up. Every slot is reset either way, including idle ones.
-        For i = 1 To 6
+        For i = LINE_BASE To MAX_LINES
             If (_CallSessions(i).getRecvCallState()) Then
                 ' If the call is ringing, we should send to busy here.
                 _sdkLib.rejectCall(_CallSessions(i).getSessionId(), 486)
@@ -562,7 +562,7 @@ Partial Public Class frm_softphone
         Dim i As Integer
         Dim ret As Integer
 
-        For i = 1 To 6
+        For i = LINE_BASE To MAX_LINES
             If (_CallSessions(i).getRecvCallState()) Then
                 ' If the call is ringing, we should send to busy here.
                 _sdkLib.rejectCall(_CallSessions(i).getSessionId(), 486)
@@ -645,7 +645,7 @@ Partial Public Class frm_softphone
         'Sets the path that the stack will use to write the SIP message log.
         Dim logPath As String = get_log_path()
         Dim ret As Integer = _sdkLib.initialize(transportType, PortSIP.PORTSIP_LOG_LEVEL.PORTSIP_LOG_NONE, logPath,
-                                             6, APP_SIP_UA, 0, 0)
+                                             MAX_LINES, APP_SIP_UA, 0, 0)
         ' On failure _SIPInited stays False, so every later helper guarded by it returns without
         ' touching the SDK.
         If ret <> 0 Then

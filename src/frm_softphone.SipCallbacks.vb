@@ -97,7 +97,7 @@ Partial Public Class frm_softphone
         'init array 
         Dim line As String
 
-        For i As Integer = 1 To 6
+        For i As Integer = LINE_BASE To MAX_LINES
             _CallSessions(i) = New Session()
             _CallSessions(i).reset()
             line = "Linha " & i
@@ -267,7 +267,7 @@ Partial Public Class frm_softphone
         Me.Invoke(New MethodInvoker(Sub() add_sip_log(log)))
         If _CallSessions(sessIndex).isReferCall() Then
             Dim orig_sess As Integer = -1
-            For i As Integer = 1 To 6 Step 1
+            For i As Integer = LINE_BASE To MAX_LINES Step 1
                 If _CallSessions(i).getSessionId() = _CallSessions(sessIndex).getOriginCallSessionId() Then
                     orig_sess = i
                     Exit For
@@ -302,7 +302,7 @@ Partial Public Class frm_softphone
 
         '// Find out a line for new income call
         Dim sessIndex As Integer = -1
-        For i = 1 To 6 Step 1
+        For i = LINE_BASE To MAX_LINES Step 1
             If _CallSessions(i).getSessionState() = False AndAlso _CallSessions(i).getRecvCallState() = False AndAlso _CallSessions(i).wn_get_session_state() <> SELECTED_STATE Then
                 sessIndex = i
                 _CallSessions(i).setRecvCallState(True)
@@ -330,7 +330,7 @@ Partial Public Class frm_softphone
         done = False
         i = 0
 
-        For i = 1 To 6 Step 1
+        For i = LINE_BASE To MAX_LINES Step 1
             If _CallSessions(i).getSessionState() Then
                 done = True
                 Exit For
