@@ -75,8 +75,8 @@ Public Class frm_basic_settings
             ' stays empty.
             _Arry = My.Settings.sip_auth_name.Split("$")
             txt_password.Text = My.Settings.sip_password
-            txt_prefix.Text = _Arry(0).ToString
-            txt_username.Text = _Arry(1).ToString
+            txt_prefix.Text = _Arry(0)
+            txt_username.Text = _Arry(1)
         Catch ex As Exception
 
         End Try

@@ -21,10 +21,8 @@ Public Class frm_load_screen
         If count_timer_load = 2 Then
             If minimal_settings() = True Then
                 'faz a verificação e já mostra o softphone
-                Dim teste As Boolean = sf_check_update()
-
                 ' False from sf_check_update sends to the update window; True opens the softphone.
-                If teste = False Then
+                If sf_check_update() = False Then
                     Me.Hide()
                     frm_sf_update.Show()
                 Else
@@ -49,27 +47,25 @@ Public Class frm_load_screen
     'Teste para ver se o setting já está minimamente configurado
     Public Function minimal_settings() As Boolean
 
-        Dim bol_ret As Boolean = False
-
         If My.Settings.sip_username = "" Then
-            Return bol_ret
+            Return False
         End If
 
         If My.Settings.sip_password = "" Then
-            Return bol_ret
+            Return False
         End If
 
         If My.Settings.sip_port = 0 Then
-            Return bol_ret
+            Return False
         End If
 
         If My.Settings.sip_server = "" Then
-            Return bol_ret
+            Return False
         End If
 
         ' Runs last, so it is reached only when all four local settings are filled.
         If test_request_data_sf() = False Then
-            Return bol_ret
+            Return False
         End If
 
         Return True
@@ -78,9 +74,7 @@ Public Class frm_load_screen
 
     Private Sub frm_load_screen_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
-        Dim isInstanceOpen As Boolean = PrevInstance()
-
-        If isInstanceOpen = True Then
+        If PrevInstance() = True Then
             ' End stops the process at once, without raising the forms' closing events.
             MsgBox("Uma instância do softphone já encontra-se em execução")
             End

@@ -19,31 +19,23 @@ Partial Public Class frm_softphone
     ''' this callback returns only after the UI thread has written the log.
     ''' </summary>
     Public Function onTransferRinging(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal sessionId As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onTransferRinging
-        Dim found As Integer
-        found = findSession(sessionId)
-        If (found = -1) Then
+        If findSession(sessionId) = -1 Then
             Return 0
         End If
-        Dim msg_x = "Transfer Ringing"
-        Invoke(New MethodInvoker(Sub() add_sip_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_sip_log("Transfer Ringing")))
         Return 0
     End Function
 
     Public Function onTransferTrying(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal sessionId As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onTransferTrying
-        Dim found As Integer
-        found = findSession(sessionId)
-        If (found = -1) Then
+        If findSession(sessionId) = -1 Then
             Return 0
         End If
-        Dim msg_x = "Transfer Trying"
-        Invoke(New MethodInvoker(Sub() add_sip_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_sip_log("Transfer Trying")))
         Return 0
     End Function
 
     Public Function onVideoRawCallback(ByVal callbackObject As IntPtr, ByVal sessionId As Integer, ByVal callbackType As Integer, ByVal width As Integer, ByVal height As Integer, ByVal data() As Byte, ByVal dataLength As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onVideoRawCallback
-        Dim va_type As PortSIP.VIDEOSTREAM_CALLBACK_MODE
-        va_type = callbackType
-        Select Case va_type
+        Select Case callbackType
             Case PortSIP.VIDEOSTREAM_CALLBACK_MODE.VIDEOSTREAM_LOCAL
             Case PortSIP.VIDEOSTREAM_CALLBACK_MODE.VIDEOSTREAM_REMOTE
         End Select
@@ -54,18 +46,12 @@ Partial Public Class frm_softphone
     ''' In VB, &amp; treats a Nothing account as an empty string, so the message is still built.
     ''' </summary>
     Public Function onWaitingFaxMessage(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal messageAccount As String, ByVal urgentNewMessageCount As Integer, ByVal urgentOldMessageCount As Integer, ByVal newMessageCount As Integer, ByVal oldMessageCount As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onWaitingFaxMessage
-        Dim msg_x As String
-        msg_x = messageAccount
-        msg_x = msg_x & " has FAX message."
-        Invoke(New MethodInvoker(Sub() add_debug_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_debug_log(messageAccount & " has FAX message.")))
         Return 0
     End Function
 
     Public Function onWaitingVoiceMessage(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal messageAccount As String, ByVal urgentNewMessageCount As Integer, ByVal urgentOldMessageCount As Integer, ByVal newMessageCount As Integer, ByVal oldMessageCount As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onWaitingVoiceMessage
-        Dim msg_x As String
-        msg_x = messageAccount
-        msg_x = msg_x & " has voice message."
-        Invoke(New MethodInvoker(Sub() add_debug_log(msg_x)))
+        Invoke(New MethodInvoker(Sub() add_debug_log(messageAccount & " has voice message.")))
         Return 0
     End Function
 
@@ -98,8 +84,7 @@ Partial Public Class frm_softphone
             _sdkLib.setRemoteVideoWindow(cs.getSessionId, IntPtr.Zero)
             cs.setHoldState(True)
             cs.wn_set_session_state("HOLD")
-            Dim msg = "Linha " + _CurrentlyLine.ToString + ": Em espera"
-            add_sip_log(msg, 0)
+            add_sip_log("Linha " + _CurrentlyLine.ToString + ": Em espera", 0)
         End If
 
         ' The old line is held before _CurrentlyLine moves, because cs is taken from the old
@@ -115,8 +100,7 @@ Partial Public Class frm_softphone
 
             cs.setHoldState(False)
             cs.wn_set_session_state("UP")
-            Dim msg = "Linha " + _CurrentlyLine.ToString + ": Chamada atendida"
-            add_sip_log(msg, 0)
+            add_sip_log("Linha " + _CurrentlyLine.ToString + ": Chamada atendida", 0)
         End If
 
         ' Switching to a ringing line answers it at once.
@@ -148,7 +132,6 @@ Partial Public Class frm_softphone
     ''' </summary>
     Public Sub seleciona_linha_livre()
         If _CallSessions(_CurrentlyLine).wn_get_session_state = "SELECTED" Then Exit Sub
-        Dim linha_selecionada = -1
         For i = LINE_BASE To MAX_LINES
             If _CallSessions(i).getSessionState = False AndAlso _CallSessions(i).getRecvCallState = False AndAlso _CallSessions(i).wn_get_session_state <> "SELECTED" Then
                 softphone_seleciona_linha(i - 1, False)
@@ -165,9 +148,7 @@ Partial Public Class frm_softphone
         clean_display = False
         lbl_display.Text = ""
         lbl_message.Text = ""
-        Dim msg_text = ""
-        msg_text = msg_text + "Ramal " + clean_caller_id(My.Settings.sip_username, "")
-        lbl_message.Text = msg_text
+        lbl_message.Text = "Ramal " + clean_caller_id(My.Settings.sip_username, "")
         _CallSessions(_CurrentlyLine).wn_set_session_state("IDLE")
     End Sub
 
@@ -181,8 +162,7 @@ Partial Public Class frm_softphone
             frm_transfer.lbl_acao.Text = "Transferir"
             frm_transfer.ShowDialog()
         Else
-            Dim code_to_send = My.Settings.transfer_code
-            For Each this_char As String In code_to_send
+            For Each this_char As String In My.Settings.transfer_code
                 send_dtmf(this_char)
                 Threading.Thread.Sleep(200)
             Next
@@ -204,18 +184,14 @@ Partial Public Class frm_softphone
         Dim result As Integer = _sdkLib.refer(_CallSessions(_CurrentlyLine).getSessionId(), referTo)
         If (result <> 0) Then
 
-            Dim msg_text = "Linha " + _CurrentlyLine.ToString
-            msg_text = msg_text + ": Erro ao transferir"
-            add_sip_log(msg_text, 0)
+            add_sip_log("Linha " + _CurrentlyLine.ToString + ": Erro ao transferir", 0)
             Exit Sub
         End If
 
         pnl_chamar.BringToFront()
         img_key_pad.BringToFront()
 
-        Dim local_message = "Linha " + _CurrentlyLine.ToString
-        local_message = local_message + ": Transferindo"
-        add_sip_log(local_message, 0)
+        add_sip_log("Linha " + _CurrentlyLine.ToString + ": Transferindo", 0)
 
     End Sub
 
@@ -233,8 +209,7 @@ Partial Public Class frm_softphone
             End If
         End If
 
-        Dim temp_txt = "MUTE : " & mute.ToString()
-        add_debug_log(temp_txt, 1)
+        add_debug_log("MUTE : " & mute.ToString(), 1)
 
         Me.APP_MUTE_MIC = mute
         _sdkLib.muteMicrophone(mute)
@@ -264,14 +239,12 @@ Partial Public Class frm_softphone
                 clean_display = True
 
                 If ((Not _SIPInited) OrElse (My.Settings.sip_register AndAlso (Not _SIPLogined))) Then
-                    Dim msg_text = "O ramal não encontra-se registrado"
-                    add_sip_log(msg_text, 0)
+                    add_sip_log("O ramal não encontra-se registrado", 0)
                     Exit Sub
                 End If
 
                 If Not lbl_display.Text.Length > 0 Then
-                    Dim msg_text = "Informe o número"
-                    add_sip_log(msg_text, 0)
+                    add_sip_log("Informe o número", 0)
                     Exit Sub
                 End If
 
@@ -314,14 +287,9 @@ Partial Public Class frm_softphone
 
                 ' Only * and # are stripped before the numeric check. For example, "*123#" becomes
                 ' "123" and passes, while "##" becomes "" and is rejected.
-                Dim lbl_display_no_symbols As String = lbl_display.Text
-                lbl_display_no_symbols = lbl_display_no_symbols.Replace("*", "")
-                lbl_display_no_symbols = lbl_display_no_symbols.Replace("#", "")
-
-                If Not IsNumeric(lbl_display_no_symbols) Then
+                If Not IsNumeric(lbl_display.Text.Replace("*", "").Replace("#", "")) Then
                     lbl_display.Text = ""
-                    Dim msg_text = "Informe o número"
-                    add_sip_log(msg_text, 0)
+                    add_sip_log("Informe o número", 0)
                     Exit Sub
                 End If
 
@@ -335,8 +303,7 @@ Partial Public Class frm_softphone
                 ' proceeds.
                 Try
                     If _CallSessions(_CurrentlyLine).getSessionState OrElse _CallSessions(_CurrentlyLine).getRecvCallState Then
-                        Dim msg_text = "Linha ocupada"
-                        add_sip_log(msg_text, 0)
+                        add_sip_log("Linha ocupada", 0)
                         Exit Sub
                     End If
                 Catch ex As Exception
@@ -368,8 +335,7 @@ Partial Public Class frm_softphone
                 ' The SDK returns a session ID, and 0 or less means failure. The line's session is
                 ' then left untouched.
                 If ss_id <= 0 Then
-                    Dim msg_text = "Erro"
-                    add_sip_log(msg_text, 0)
+                    add_sip_log("Erro", 0)
                     Exit Sub
                 End If
 
@@ -388,11 +354,9 @@ Partial Public Class frm_softphone
                 _CallSessions(_CurrentlyLine).wn_set_sessionWay("outgoing")
                 _CallSessions(_CurrentlyLine).wn_set_sessionCallStart(_getCallTimeStart)
 
-                Dim ss_message = "Chamando..."
-                add_sip_log(ss_message, 0)
+                add_sip_log("Chamando...", 0)
 
-                ss_message = "Chamando " + dest
-                add_debug_log(ss_message, 0)
+                add_debug_log("Chamando " + dest, 0)
 
                 pnl_desligar.BringToFront()
                 img_key_pad.BringToFront()
@@ -416,8 +380,7 @@ Partial Public Class frm_softphone
         _sdkLib.displayLocalVideo(True)
 
         If r_video <> 0 Then
-            Dim ss_message = "Falha ao enviar video"
-            add_sip_log(ss_message, 0)
+            add_sip_log("Falha ao enviar video", 0)
 
         End If
     End Sub
@@ -460,23 +423,20 @@ Partial Public Class frm_softphone
         If (_CallSessions(_CurrentlyLine).getRecvCallState) Then
             _sdkLib.rejectCall(_CallSessions(_CurrentlyLine).getSessionId, 486)
             _CallSessions(_CurrentlyLine).reset()
-            Dim msg_text = "Chamada Rejeitada"
-            add_sip_log(msg_text, 0)
+            add_sip_log("Chamada Rejeitada", 0)
             hide_frm_popup()
             Exit Sub
         ElseIf (_CallSessions(_CurrentlyLine).getSessionState) Then
             _sdkLib.hangUp(_CallSessions(_CurrentlyLine).getSessionId)
             _CallSessions(_CurrentlyLine).reset()
-            Dim msg_text = "Chamada Finalizada"
-            add_sip_log(msg_text, 0)
+            add_sip_log("Chamada Finalizada", 0)
             on_hangup()
             softphone_parar_video()
             hide_frm_popup()
             ' The microphone is unmuted only when no line is still connected, so mute carries over
             ' to other calls.
             If Me.APP_MUTE_MIC Then
-                Dim ch_actives = count_active_channels()
-                If ch_actives < 1 Then
+                If count_active_channels() < 1 Then
                     softphone_mute(False, False)
                 End If
             End If
@@ -511,11 +471,10 @@ Partial Public Class frm_softphone
         softphone_idle_time_update()
         Dim linha_anterior As Integer = _CurrentlyLine
         ComboBoxLines.SelectedIndex = indice_linha
-        Dim msg = "Linha: " + (indice_linha + 1).ToString() + " selecionada "
-        add_debug_log(msg, 0)
+        add_debug_log("Linha: " + (indice_linha + 1).ToString() + " selecionada ", 0)
         Application.DoEvents()
 
-        Select Case CStr(_CallSessions(_CurrentlyLine).wn_get_session_state)
+        Select Case _CallSessions(_CurrentlyLine).wn_get_session_state
             Case "INCOMMING"
                 softphone_atender()
             Case "SELECTED"
@@ -548,8 +507,7 @@ Partial Public Class frm_softphone
         '****************
         If ((Not _SIPInited) OrElse (My.Settings.sip_register AndAlso (Not _SIPLogined))) Then Exit Sub
         If (Not _CallSessions(_CurrentlyLine).getRecvCallState) Then
-            Dim msg_text = "Não há chamada tocando na linha atual"
-            add_sip_log(msg_text, 0)
+            add_sip_log("Não há chamada tocando na linha atual", 0)
             Exit Sub
         End If
 
@@ -569,16 +527,14 @@ Partial Public Class frm_softphone
 
         Dim res As Integer = _sdkLib.answerCall(_CallSessions(_CurrentlyLine).getSessionId, Me.APP_ANSWER_VIDEO)
         If (res = 0) Then
-            Dim msg_text = "Chamada Atendida"
-            add_sip_log(msg_text, 0)
+            add_sip_log("Chamada Atendida", 0)
             pnl_desligar.BringToFront()
             img_key_pad.BringToFront()
             Application.DoEvents()
             Application.DoEvents()
         Else
             _CallSessions(_CurrentlyLine).reset()
-            Dim msg_text = display_error_message(res)
-            add_sip_log(msg_text, 0)
+            add_sip_log(display_error_message(res), 0)
             ' A call that could not be answered is not logged as answered; its ring and popup end.
             hide_frm_popup()
             on_hangup()
@@ -644,8 +600,7 @@ Partial Public Class frm_softphone
         hide_frm_popup()
         pnl_chamar.BringToFront()
         img_key_pad.BringToFront()
-        Dim msg_text = "Chamada rejeitada"
-        add_sip_log(msg_text, 0)
+        add_sip_log("Chamada rejeitada", 0)
 
         '****************
     End Sub
@@ -653,9 +608,6 @@ Partial Public Class frm_softphone
 
 
     Private Sub trk_microphone_Scroll_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim barVal As Double
-        barVal = (trk_microphone.Value * 100) / trk_microphone.Maximum
-
         If (Not _SIPInited) Then
             Return
         End If
@@ -667,10 +619,9 @@ Partial Public Class frm_softphone
     End Sub
 
     Public Function _getCallTimeStart() As String
-        Dim current_time_x = Now
+        Dim current_time = Now
         ' The time part uses ToLongTimeString, so its format follows the current culture.
-        Dim current_time = current_time_x.ToString("yyyy-MM-dd") + " " + current_time_x.ToLongTimeString
-        Return current_time
+        Return current_time.ToString("yyyy-MM-dd") + " " + current_time.ToLongTimeString
 
     End Function
 
@@ -764,13 +715,11 @@ Partial Public Class frm_softphone
 
         '------------
 
-        Select Case CStr(_CallSessions(_CurrentlyLine).wn_get_session_state)
+        Select Case _CallSessions(_CurrentlyLine).wn_get_session_state
 
             ' A SELECTED line with no activity for over 30 seconds is cleared.
             Case "SELECTED"
-                Dim temp_date As DateTime = DateTime.Now
-                Dim seconds = DateDiff(DateInterval.Second, last_change_idle_time, temp_date)
-                If seconds > 30 Then
+                If DateDiff(DateInterval.Second, last_change_idle_time, DateTime.Now) > 30 Then
                     softphone_limpar()
                 End If
         End Select
@@ -808,9 +757,8 @@ Partial Public Class frm_softphone
 
             Dim call_sessions As String()
             call_sessions = _CallSessions(cs).wn_get_session
-            Dim such_call_session As String = _CallSessions(cs).wn_get_session_state()
 
-            Select Case such_call_session
+            Select Case _CallSessions(cs).wn_get_session_state()
 
                 Case "IDLE"
 

@@ -34,8 +34,7 @@ Partial Public Class frm_softphone
                     Dim uptime As Long = DateDiff(DateInterval.Second, time_start, time_now)
                     ' Elapsed whole seconds are shown as a TimeSpan, e.g. 3725 seconds shows
                     ' "01:02:05". Past 24 hours the day count is prefixed, as in "1.00:00:05".
-                    Dim call_time_str As String = TimeSpan.FromSeconds(uptime).ToString
-                    lbl_calltime.Text = call_time_str
+                    lbl_calltime.Text = TimeSpan.FromSeconds(uptime).ToString
                 Catch ex As Exception
                 End Try
                 
@@ -45,8 +44,7 @@ Partial Public Class frm_softphone
                     lbl_display.Text = session(3)
                 Else
                     'chamada entrada
-                    Dim res As String = clean_caller_id(session(1), session(2))
-                    lbl_display.Text = res
+                    lbl_display.Text = clean_caller_id(session(1), session(2))
 
                     'check for a display name
                     If Not session(2).Trim() = "" Then
@@ -486,13 +484,11 @@ Partial Public Class frm_softphone
 
     Sub start_ring_phone()
 
-        Dim active_channels As Integer = count_active_channels()
         ' With another call active, a looping beep replaces the ring and SF_IS_RINGING stays
         ' False, so the timer ring never starts. stop_ring_phone stops this beep through
         ' My.Computer.Audio.Stop.
-        If active_channels > 0 Then
-            Dim arq As String = System.AppDomain.CurrentDomain.BaseDirectory + "Beep.wav"
-            My.Computer.Audio.Play(arq, AudioPlayMode.BackgroundLoop)
+        If count_active_channels() > 0 Then
+            My.Computer.Audio.Play(System.AppDomain.CurrentDomain.BaseDirectory + "Beep.wav", AudioPlayMode.BackgroundLoop)
             Return
         End If
 
@@ -521,12 +517,10 @@ Partial Public Class frm_softphone
 
     Sub start_dial_tone()
         Try
-            Dim status As String = _CallSessions(_CurrentlyLine).wn_get_session_state()
             ' The dial tone plays once, and only while the current line is in the SELECTED state.
             ' Any failure is ignored.
-            If status = "SELECTED" Then
-                Dim arq As String = System.AppDomain.CurrentDomain.BaseDirectory + "Line.wav"
-                My.Computer.Audio.Play(arq)
+            If _CallSessions(_CurrentlyLine).wn_get_session_state() = "SELECTED" Then
+                My.Computer.Audio.Play(System.AppDomain.CurrentDomain.BaseDirectory + "Line.wav")
             End If
         Catch ex As Exception
         End Try

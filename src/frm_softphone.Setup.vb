@@ -181,7 +181,7 @@ Partial Public Class frm_softphone
             Case Else
                 videoResolution = VIDEO_RESOLUTION.VIDEO_VGA
         End Select
-        Dim ret = _sdkLib.setVideoResolution(videoResolution)
+        _sdkLib.setVideoResolution(videoResolution)
     End Sub
 
     Private Sub SetSRTPType()
@@ -367,12 +367,9 @@ Partial Public Class frm_softphone
 
         Dim nwave_device As New NAudio.Wave.WaveOut
         For i = 0 To NAudio.Wave.WaveOut.DeviceCount - 1
-            Dim niDeviceInfo As Object
-            niDeviceInfo = NAudio.Wave.WaveOut.GetCapabilities(i)
-            Dim wave_device_name As String = niDeviceInfo.ProductName
             ' This list has no default entry, so its indices line up with NAudio WaveOut device
             ' numbers.
-            list_ring_device.Add(wave_device_name)
+            list_ring_device.Add(NAudio.Wave.WaveOut.GetCapabilities(i).ProductName)
         Next
         nwave_device.Dispose()
 
@@ -399,16 +396,12 @@ Partial Public Class frm_softphone
         '21/08/2015
         _sdkLib.setSpeakerVolume(speakerVolume)
 
-        Dim percent As Double = trk_speaker2.Value * 100 / trk_speaker2.Maximum
-
         'Update the Mic device list
         '21/08/2015
         Dim micLevel As Integer = _sdkLib.getMicVolume()
         trk_microphone.Minimum = 0
         trk_microphone.Maximum = 255
         trk_microphone.Value = micLevel
-        trk_microphone.Value = micLevel
-        Dim percent2 As Double = trk_microphone.Value * 100 / trk_microphone.Maximum
     End Sub
 
     ''' <summary>
@@ -669,12 +662,9 @@ Partial Public Class frm_softphone
 
             ' Check required parameters !!
             'Check init settings
-            Dim sip_check = check_init_settings()
-
-
             ' When settings are incomplete, the settings dialog is shown modally and this call
             ' ends without setUser or registration.
-            If sip_check = False Then
+            If check_init_settings() = False Then
                 'get user info
                 frm_basic_settings.ShowDialog()
             Else
@@ -698,7 +688,7 @@ Partial Public Class frm_softphone
                 ' Random.Next(1000, 5000) excludes the upper bound, so this yields 5000 to 8999; a
                 ' draw of 1234 gives 5234. A fresh value is drawn on every startup.
                 Dim local_sip_port As Integer = New Random().Next(1000, 5000) + 4000
-                Dim strSDKLocalIP = getLocalIP()
+                getLocalIP()
 
                 ret = _sdkLib.setUser(
              sip_user_name, ' username          

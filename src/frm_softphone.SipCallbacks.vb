@@ -95,14 +95,11 @@ Partial Public Class frm_softphone
         img_key_pad.BringToFront()
 
         'init array 
-        Dim line As String
-
         For i As Integer = LINE_BASE To MAX_LINES
             _CallSessions(i) = New Session()
             _CallSessions(i).reset()
-            line = "Linha " & i
             setLineButtonIdle(i)
-            ComboBoxLines.Items.Add(line)
+            ComboBoxLines.Items.Add("Linha " & i)
         Next
 
         _SIPInited = False
@@ -120,13 +117,11 @@ Partial Public Class frm_softphone
 
     Public Sub get_session_headers(ByVal signal As String, ByVal sessIndex As Integer)
         Dim signal_lines As String() = signal.Split(ControlChars.Cr)
-        Dim str_header As String
         Dim suid As String()
 
         For Each key_value As String In signal_lines
             If key_value.Contains("CBX_UID") Then
-                str_header = key_value
-                suid = str_header.Split(":")
+                suid = key_value.Split(":")
                 _CallSessions(sessIndex).setSessionUid(suid(1))
             End If
             add_debug_log("protocol --> " & key_value, LogType.Protocol)
@@ -227,8 +222,7 @@ Partial Public Class frm_softphone
         clean_display = True
 
         If APP_MUTE_MIC = True Then
-            Dim act_lines = count_active_channels()
-            If act_lines < 1 Then
+            If count_active_channels() < 1 Then
                 Me.Invoke(New MethodInvoker(Sub() softphone_mute(False, False)))
             End If
         End If
@@ -290,8 +284,6 @@ Partial Public Class frm_softphone
     Public Function onInviteIncoming(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal sessionId As Integer, ByVal callerDisplayName As String, ByVal caller As String, ByVal calleeDisplayName As String, ByVal callee As String, ByVal audioCodecNames As String, ByVal videoCodecNames As String, ByVal existsAudio As Boolean, ByVal existsVideo As Boolean) As Integer Implements PortSIP.SIPCallbackEvents.onInviteIncoming
         Dim done As Boolean
         Dim i As Integer
-        Dim block_state As Boolean
-        Dim video_acept As Boolean
 
         Const SELECTED_STATE As String = "SELECTED"
 
@@ -328,7 +320,6 @@ Partial Public Class frm_softphone
 
         Dim outText As String = String.Empty
         done = False
-        i = 0
 
         For i = LINE_BASE To MAX_LINES Step 1
             If _CallSessions(i).getSessionState() Then
@@ -336,8 +327,6 @@ Partial Public Class frm_softphone
                 Exit For
             End If
         Next
-        block_state = APP_AUTO_ANSWER
-        video_acept = APP_ANSWER_VIDEO
 
         _CallSessions(sessIndex).wn_set_sessionWay("incoming")
         _CallSessions(sessIndex).wn_set_sessionLine(sessIndex)
@@ -361,7 +350,7 @@ Partial Public Class frm_softphone
 
             'Soft Phone Auto Answer
             If done = False Then
-                If block_state = True Then
+                If APP_AUTO_ANSWER = True Then
                     Me.Invoke(New MethodInvoker(Sub() softphone_atender()))
                 End If
             End If
@@ -612,19 +601,13 @@ Partial Public Class frm_softphone
         Return 0
     End Function
     Public Function onRegisterFailure(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal statusText As String, ByVal statusCode As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onRegisterFailure
-        Me.Invoke(New MethodInvoker(Sub()
-                                        Dim registter_error As String = "Erro de registro"
-                                        add_sip_log(registter_error, 0)
-                                    End Sub))
+        Me.Invoke(New MethodInvoker(Sub() add_sip_log("Erro de registro", 0)))
         _SIPLogined = False
         Return 0
     End Function
     Public Function onRegisterSuccess(ByVal callbackIndex As Integer, ByVal callbackObject As Integer, ByVal statusText As String, ByVal statusCode As Integer) As Integer Implements PortSIP.SIPCallbackEvents.onRegisterSuccess
 
-        Me.Invoke(New MethodInvoker(Sub()
-                                        Dim registter_error As String = "Ramal " & My.Settings.sip_username & " registrado"
-                                        add_sip_log(registter_error, 0)
-                                    End Sub))
+        Me.Invoke(New MethodInvoker(Sub() add_sip_log("Ramal " & My.Settings.sip_username & " registrado", 0)))
         Me.Invoke(New MethodInvoker(Sub() after_register()))
 
         _SIPLogined = True

@@ -63,8 +63,6 @@ Partial Public Class frm_softphone
     End Sub
     ''Sub para alterar o volume do microphone
     Private Sub trk_microphone_Scroll(sender As Object, e As ScrollEventArgs) Handles trk_microphone.Scroll
-        Dim percent As Double
-        percent = (trk_microphone.Value * 100) / trk_microphone.Maximum
         ' Before the SIP library is initialised, the slider moves but no volume is applied.
         If _SIPInited = False Then
             Return
@@ -74,8 +72,6 @@ Partial Public Class frm_softphone
     End Sub
     'SUB PARA ALTERAR O VOLUME DOS ALTO FALANTES
     Private Sub trk_speaker_Scroll(sender As Object, e As ScrollEventArgs) Handles trk_speaker.Scroll
-        Dim percent As Double
-        percent = (trk_speaker.Value * 100) / trk_speaker.Maximum
         If _SIPInited = False Then
             Return
         End If
@@ -260,8 +256,6 @@ Partial Public Class frm_softphone
 
     End Sub
     Private Sub trk_speaker2_Scroll(sender As Object, e As EventArgs) Handles trk_speaker2.Scroll
-        Dim percent As Double
-        percent = (trk_speaker2.Value * 100) / trk_speaker2.Maximum
         If _SIPInited = False Then
             Return
         End If
@@ -514,8 +508,6 @@ Partial Public Class frm_softphone
     End Sub
     Public Sub cria_conferencia()
         Dim videoResolutions As VIDEO_RESOLUTION = VIDEO_RESOLUTION.VIDEO_CIF
-        Dim conference_width As Integer
-        Dim conference_heigth As Integer
         Dim returnValue As Integer
 
         ' Unknown or empty resolution names fall back to VGA. The initial CIF value is always
@@ -539,9 +531,6 @@ Partial Public Class frm_softphone
                 videoResolutions = VIDEO_RESOLUTION.VIDEO_VGA
         End Select
 
-        conference_width = 352
-        conference_heigth = 288
-
         ''CRIAR PARA AGORA APENAS UM PARA 5
 
         returnValue = _sdkLib.createConference(frm_video.remoteVideoPanel.Handle, videoResolutions, False)
@@ -551,18 +540,14 @@ Partial Public Class frm_softphone
         If Not returnValue = 0 Then
 
 
-            Dim log_message As String
-            log_message = "Falha ao criar conferencia"
-            add_sip_log(log_message, 0)
+            add_sip_log("Falha ao criar conferencia", 0)
             CALL_CONFERENCE = False
             img_call_conference.Image = img_lib_callconference_off.Image
 
 
         Else
 
-            Dim log_message As String
-            log_message = "Conferencia criada com sucesso."
-            add_sip_log(log_message, 0)
+            add_sip_log("Conferencia criada com sucesso.", 0)
 
 
             CALL_CONFERENCE = True
@@ -592,7 +577,6 @@ Partial Public Class frm_softphone
 
     Public Sub finaliza_conferencia()
         Dim err_code As Integer
-        Dim log_message As String
 
         'colocando linhas em hold
         For i As Integer = 1 To 5
@@ -614,8 +598,7 @@ Partial Public Class frm_softphone
         Next
 
         _sdkLib.destroyConference()
-        log_message = "Conferencia Finalizada"
-        add_sip_log(log_message, 0)
+        add_sip_log("Conferencia Finalizada", 0)
         CALL_CONFERENCE = False
 
 

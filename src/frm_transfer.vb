@@ -68,8 +68,7 @@ Public Class frm_transfer
                 frm_softphone.lbl_cfw.Text = "Desvio: " & txt_destino.Text
                 frm_softphone._sdkLib.enableCallForward(False, txt_destino.Text)
                 frm_softphone.lbl_cfw.Visible = True
-                Dim txt_log As String = "Desvio ativado"
-                add_sip_log(txt_log, 0)
+                add_sip_log("Desvio ativado", 0)
                 frm_softphone.mnucwf.Image = frm_softphone.img_lib_menu_item_on.Image
             End If
         End If
