@@ -1,5 +1,5 @@
-' Jobs 13 (hold), 14 (six lines), 15 (blind transfer), 16 (call forward), 19 (conference) and 27 (transfer asked
-' by the far end), and the free-line rule of the keypad. The PBX (pbx.xml) is on 15300, a far end calling in on 15301.
+' Lines: hold, six lines, blind transfer, call forward, conference and a transfer asked by the far end, and the
+' free-line rule of the keypad. The PBX (pbx.xml) is on 15300, a far end calling in on 15301.
 Public Class LineTests
     Implements IDisposable
 

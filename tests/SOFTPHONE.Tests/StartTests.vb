@@ -1,6 +1,6 @@
-' Jobs 1-7 (start, second copy, e-mail setup, update notice, basic and advanced settings, reset) and the rules they
-' rest on: check_init_settings, the e-mail check, the transport/SRTP/resolution choices, the codec list, a refused
-' registration. PBX/SIPp on ports 15101-15199 (media 16101-16199), provisioning stand-in on 8101-8119.
+' Start: the splash, a second copy, the e-mail setup, the update notice, basic and advanced settings, the reset, and
+' the rules they rest on: check_init_settings, the e-mail check, the transport/SRTP/resolution choices, the codec
+' list, a refused registration. PBX/SIPp on ports 15101-15199 (media 16101-16199), provisioning stand-in on 8101-8119.
 Public Class StartTests
     Implements IDisposable
 
@@ -28,8 +28,8 @@ Public Class StartTests
         Return String.Join(" ", CType(Sdk("_audio"), IEnumerable(Of SOFTPHONE.PortSIP.AUDIOCODEC_TYPE)).Select(Function(c) c.ToString.Replace("AUDIOCODEC_", "")))
     End Function
 
-    ' Job 1: about 2 s after it shows, the splash opens the e-mail setup when the settings are incomplete or the
-    ' provisioning service refuses the account, else the softphone (no newer version here; see job 4 for that).
+    ' About 2 s after it shows, the splash opens the e-mail setup when the settings are incomplete or the
+    ' provisioning service refuses the account, else the softphone (no newer version here; see Update_notice_then_softphone for that).
     <Theory>
     <InlineData("", "senha1001", "frm_email_setting")>
     <InlineData("12$1001", "errada", "frm_email_setting")>
@@ -46,7 +46,7 @@ Public Class StartTests
              End Sub)
     End Sub
 
-    ' Job 2: a second copy on the same data shows the message and ends once it is dismissed; the first goes on.
+    ' A second copy on the same data shows the message and ends once it is dismissed; the first goes on.
     <Fact> Public Sub Second_copy_is_refused()
         S.Reset()
         Dim data As String = Nothing
@@ -69,7 +69,7 @@ Public Class StartTests
         Next
     End Sub
 
-    ' Job 3: empty and invalid addresses refused, the code mailed by the service, a wrong code refused, the right
+    ' Empty and invalid addresses refused, the code mailed by the service, a wrong code refused, the right
     ' one saves the account; Finalizar opens the softphone.
     <Fact> Public Sub Email_setup_saves_the_account()
         S.Reset()
@@ -126,7 +126,7 @@ Public Class StartTests
              End Sub)
     End Sub
 
-    ' Job 4: with a newer version on the service the start shows the notice; going on opens the softphone.
+    ' With a newer version on the service the start shows the notice; going on opens the softphone.
     <Fact> Public Sub Update_notice_then_softphone()
         UseAccount(15122)
         S.sip_username = "12$1001" : S.sip_password = "senha1001"
@@ -142,7 +142,7 @@ Public Class StartTests
              End Sub)
     End Sub
 
-    ' Job 5: each empty field is highlighted and stops the save; the account and devices are saved, the phone leaves
+    ' Each empty field is highlighted and stops the save; the account and devices are saved, the phone leaves
     ' the PBX and starts again. The default server is withheld in this build (it decodes to ""), so the restart
     ' asks for the settings again instead of registering.
     <Fact> Public Sub Basic_settings_checked_and_saved()
@@ -176,7 +176,7 @@ Public Class StartTests
              End Sub)
     End Sub
 
-    ' Job 6: "Avançado" opens the advanced settings with the saved values; Save keeps the new ones and registers
+    ' "Avançado" opens the advanced settings with the saved values; Save keeps the new ones and registers
     ' on the new server port with the new account, transport and codecs.
     <Fact> Public Sub Advanced_settings_loaded_saved_and_registered()
         pbx = StartPbx(15124, 16124)
@@ -207,7 +207,7 @@ Public Class StartTests
              End Sub)
     End Sub
 
-    ' Job 7: dialing #9#73887## and confirming resets every setting and ends the program (run as its own process);
+    ' Dialing #9#73887## and confirming resets every setting and ends the program (run as its own process);
     ' its saved settings are the reset values; the transfer code is kept.
     <Fact> Public Sub Reset_code_resets_settings_and_ends()
         UseAccount(15126)

@@ -1,5 +1,5 @@
-' Jobs 18, 20-26 (mute and volume, video, history, audio mode, device change, SIP log window, exit/minimize/tray,
-' window) and the rules they rest on. PBX on 127.0.0.1:15400 (media 16400), provisioning stand-in on 8120.
+' Windows: mute and volume, video, history, audio mode, device change, the SIP log window, exit/minimize/tray, the
+' window itself, and the rules they rest on. PBX on 127.0.0.1:15400 (media 16400), provisioning stand-in on 8120.
 Public Class WindowTests
     Implements IDisposable
 
@@ -191,7 +191,7 @@ Public Class WindowTests
              End Sub)
     End Sub
 
-    ' Job 25 to its end, by mouse in a program run on its own: img_menu opens the menu, its Sair the dialog, and the
+    ' Exit to its end, by mouse in a program run on its own: img_menu opens the menu, its Sair the dialog, and the
     ' dialog's Sair unregisters (REGISTER with Expires: 0) and ends the program.
     <Fact> Public Sub Menu_exit_unregisters_and_ends()
         pbx = StartPbx(Port, Port + 1000)
