@@ -98,7 +98,7 @@ Partial Class frm_softphone
         Me.trk_microphone = New MetroFramework.Controls.MetroTrackBar()
         Me.PictureBox8 = New System.Windows.Forms.PictureBox()
         Me.img_botton_display = New System.Windows.Forms.PictureBox()
-        Me.tmr_form_rezise = New System.Windows.Forms.Timer(Me.components)
+        Me.tmr_form_resize = New System.Windows.Forms.Timer(Me.components)
         Me.txt_log = New System.Windows.Forms.TextBox()
         Me.img_main_pannel = New System.Windows.Forms.Panel()
         Me.img_call_conference = New System.Windows.Forms.PictureBox()
@@ -1305,9 +1305,9 @@ Partial Class frm_softphone
         Me.img_botton_display.TabStop = False
         Me.img_botton_display.Visible = False
         '
-        'tmr_form_rezise
+        'tmr_form_resize
         '
-        Me.tmr_form_rezise.Interval = 1
+        Me.tmr_form_resize.Interval = 1
         '
         'txt_log
         '

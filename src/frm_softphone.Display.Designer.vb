@@ -38,7 +38,7 @@ Partial Class frm_softphone
     Friend WithEvents pnl_keyboard As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents main_pannel As System.Windows.Forms.Panel
-    Friend WithEvents tmr_form_rezise As System.Windows.Forms.Timer
+    Friend WithEvents tmr_form_resize As System.Windows.Forms.Timer
     Friend WithEvents txt_log As System.Windows.Forms.TextBox
     Friend WithEvents img_main_pannel As System.Windows.Forms.Panel
     Friend WithEvents img_key_pad As System.Windows.Forms.PictureBox

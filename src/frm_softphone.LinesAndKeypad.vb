@@ -300,9 +300,7 @@ Partial Public Class frm_softphone
             ' flag and state, and only a log line is written.
             If ret <> 0 Then
                 '0 Sucesso
-                Dim speaksring As String = "Linha " & _CurrentlyLine.ToString()
-                speaksring &= ": Falha ao colocar chamada em espera."
-                add_sip_log(speaksring, 0)
+                add_sip_log("Linha " & _CurrentlyLine.ToString() & ": Falha ao colocar chamada em espera.", 0)
                 Return
             End If
 
@@ -310,9 +308,7 @@ Partial Public Class frm_softphone
             _CallSessions(_CurrentlyLine).setHoldState(True)
             _CallSessions(_CurrentlyLine).wn_set_session_state("HOLD")
 
-            Dim speakString As String = "Linha " & _CurrentlyLine.ToString()
-            speakString &= ": Em espera"
-            add_sip_log(speakString, 0)
+            add_sip_log("Linha " & _CurrentlyLine.ToString() & ": Em espera", 0)
             ' The resume panel is raised first and then the keypad image on top of it, so the
             ' keypad stays visible over the swapped panel.
             pnl_despausar.BringToFront()
@@ -326,9 +322,7 @@ Partial Public Class frm_softphone
                 _CallSessions(_CurrentlyLine).setHoldState(True)
                 _CallSessions(_CurrentlyLine).wn_set_session_state("HOLD")
 
-                Dim speakString As String = "Linha " & _CurrentlyLine.ToString()
-                speakString &= ": Falha ao retornar chamada."
-                add_sip_log(speakString, 0)
+                add_sip_log("Linha " & _CurrentlyLine.ToString() & ": Falha ao retornar chamada.", 0)
                 Return
             End If
 
@@ -337,9 +331,7 @@ Partial Public Class frm_softphone
             _CallSessions(_CurrentlyLine).wn_set_session_state("UP")
 
             ' api set incall state                
-            Dim speakString2 As String = "Linha " & _CurrentlyLine.ToString()
-            speakString2 &= ": Retornada"
-            add_sip_log(speakString2, 0)
+            add_sip_log("Linha " & _CurrentlyLine.ToString() & ": Retornada", 0)
             ' Same order as on hold: the hang-up panel first, then the keypad image above it.
             pnl_desligar.BringToFront()
             img_key_pad.BringToFront()
@@ -810,47 +802,47 @@ Partial Public Class frm_softphone
         ' edge.
         If mode = "min" Then
             main_pannel.Visible = False
-            Me.Height = FRM_MIN_HEIGH
+            Me.Height = FRM_MIN_HEIGHT
         Else
             main_pannel.Visible = True
-            Me.Height = FRM_MAX_HEIGH
+            Me.Height = FRM_MAX_HEIGHT
         End If
         pnl_rodape.Top = Me.Height - pnl_rodape.Height
     End Sub
 
-    Private Sub tmr_form_rezise_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr_form_rezise.Tick
-        Dim rezise_inc As Integer = 20
-        ' Height moves 20 pixels per tick toward FRM_SET_HEIGH. The final step snaps to it, stops
+    Private Sub tmr_form_resize_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr_form_resize.Tick
+        Dim resize_inc As Integer = 20
+        ' Height moves 20 pixels per tick toward FRM_SET_HEIGHT. The final step snaps to it, stops
         ' the timer and saves the height. Example: 400 down to 250 goes 380, 360, … 260, then 250.
-        If Not Me.Height = FRM_SET_HEIGH Then
+        If Not Me.Height = FRM_SET_HEIGHT Then
             'check if the window is up
-            If Me.Height > FRM_SET_HEIGH Then
+            If Me.Height > FRM_SET_HEIGHT Then
                 ' The main panel is hidden from the first shrinking tick.
                 main_pannel.Visible = False
-                Dim dif As Integer = Me.Height - FRM_SET_HEIGH
-                If dif <= rezise_inc Then
-                    Me.Height = FRM_SET_HEIGH
-                    Me.tmr_form_rezise.Enabled = False
+                Dim dif As Integer = Me.Height - FRM_SET_HEIGHT
+                If dif <= resize_inc Then
+                    Me.Height = FRM_SET_HEIGHT
+                    Me.tmr_form_resize.Enabled = False
                     My.Settings.app_sf_size = Me.Height
                     My.Settings.Save()
                     lbl_form_size.Text = Me.Height.ToString
                 Else
-                    Me.Height = Me.Height - rezise_inc
+                    Me.Height = Me.Height - resize_inc
                 End If
 
-            ElseIf Me.Height < FRM_SET_HEIGH Then
+            ElseIf Me.Height < FRM_SET_HEIGHT Then
                 'check if the window is down   
                 main_pannel.Visible = True
                 ' Growing shows the main panel from the first tick.
-                Dim dif As Integer = FRM_SET_HEIGH - Me.Height
-                If dif <= rezise_inc Then
-                    Me.Height = FRM_SET_HEIGH
-                    Me.tmr_form_rezise.Enabled = False
+                Dim dif As Integer = FRM_SET_HEIGHT - Me.Height
+                If dif <= resize_inc Then
+                    Me.Height = FRM_SET_HEIGHT
+                    Me.tmr_form_resize.Enabled = False
                     lbl_form_size.Text = Me.Height.ToString
                     My.Settings.app_sf_size = Me.Height
                     My.Settings.Save()
                 Else
-                    Me.Height = Me.Height + rezise_inc
+                    Me.Height = Me.Height + resize_inc
                 End If
             End If
             pnl_rodape.Top = Me.Height - pnl_rodape.Height + 2

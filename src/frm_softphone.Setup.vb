@@ -40,16 +40,16 @@ Partial Public Class frm_softphone
     Private img_line_blink_state_incoming As Boolean = False
     Public main_panel_mode As String = "keypad"
 
-    Dim FRM_MAX_HEIGH As Integer = 394
-    Dim FRM_MIN_HEIGH As Integer = 170
+    Dim FRM_MAX_HEIGHT As Integer = 394
+    Dim FRM_MIN_HEIGHT As Integer = 170
     Dim FRM_MAX_WIDTH As Integer = 269
-    Dim FRM_SET_HEIGH As Integer = FRM_MAX_HEIGH
+    Dim FRM_SET_HEIGHT As Integer = FRM_MAX_HEIGHT
 
     ''' <summary>
     ''' Reading frm_popup_call here creates that form's default instance during field
     ''' initialization, which runs before InitializeComponent.
     ''' </summary>
-    Dim FRM_POPUP_HEIGH As Integer = frm_popup_call.Height
+    Dim FRM_POPUP_HEIGHT As Integer = frm_popup_call.Height
     Dim FRM_POPUP_WIDTH As Integer = frm_popup_call.Width
 
     Dim clean_display = False

@@ -18,15 +18,15 @@ Partial Public Class frm_softphone
         ' designer, so they must be computed before the footer is moved to the bottom edge.
         Me.Width = 300
         ' The full height is where the footer's bottom edge sits, less one pixel.
-        FRM_MAX_HEIGH = pnl_rodape.Top + pnl_rodape.Height - 1
+        FRM_MAX_HEIGHT = pnl_rodape.Top + pnl_rodape.Height - 1
         ' The compact height ends just below img_botton_display, with room left for the footer,
         ' less three pixels.
-        FRM_MIN_HEIGH = img_botton_display.Top + pnl_rodape.Height - 3
+        FRM_MIN_HEIGHT = img_botton_display.Top + pnl_rodape.Height - 3
         ' The footer is pinned to the bottom edge, one pixel past it, so it stays visible in both
         ' heights.
         pnl_rodape.Top = Me.Height - pnl_rodape.Height + 1
         ''Verificar altura no lauch
-        If My.Settings.app_sf_size = FRM_MIN_HEIGH Then
+        If My.Settings.app_sf_size = FRM_MIN_HEIGHT Then
             frm_set_mode("min")
         Else
             frm_set_mode("max")
@@ -38,13 +38,13 @@ Partial Public Class frm_softphone
     Private Sub img_key_pad_Click(sender As Object, e As EventArgs) Handles img_key_pad.Click
         ' Any height other than exactly the compact one counts as expanded, so a window caught
         ' mid-animation is sent to compact.
-        If Me.Height = FRM_MIN_HEIGH Then
-            FRM_SET_HEIGH = FRM_MAX_HEIGH
+        If Me.Height = FRM_MIN_HEIGHT Then
+            FRM_SET_HEIGHT = FRM_MAX_HEIGHT
         Else
-            FRM_SET_HEIGH = FRM_MIN_HEIGH
+            FRM_SET_HEIGHT = FRM_MIN_HEIGHT
         End If
-        ' The resize itself is done by the timer, which moves the height toward FRM_SET_HEIGH.
-        tmr_form_rezise.Enabled = True
+        ' The resize itself is done by the timer, which moves the height toward FRM_SET_HEIGHT.
+        tmr_form_resize.Enabled = True
     End Sub
     ''Sub pre chamar o formulario de video
     Private Sub img_chamar_video_Click(sender As Object, e As EventArgs) Handles img_chamar_video.Click
@@ -209,7 +209,7 @@ Partial Public Class frm_softphone
         ''#2 - 13
         '#3 - 9
 
-        Dim disp_lenght As Integer = lbl_display.Text.Length
+        Dim disp_length As Integer = lbl_display.Text.Length
         ' Font.Size is a Single. It is stored as an Integer only for the comparison below, which
         ' holds because the sizes used are whole numbers.
         Dim disp_font_size As Integer = lbl_display.Font.Size
@@ -217,33 +217,33 @@ Partial Public Class frm_softphone
 
         ''Font Size Middle = 13
 
-        Dim mod_tamanho_Type As Integer
+        Dim new_font_size As Integer
 
         ' Up to 19 characters use size 18 bold, 20 to 25 use size 13, and over 25 use size 9, both
         ' regular. For example, 22 characters give size 13.
-        If disp_lenght <= 19 Then
-            mod_tamanho_Type = 18
+        If disp_length <= 19 Then
+            new_font_size = 18
         Else
 
-            If disp_lenght <= 25 Then
-                mod_tamanho_Type = 13
+            If disp_length <= 25 Then
+                new_font_size = 13
             Else
-                mod_tamanho_Type = 9
+                new_font_size = 9
             End If
 
 
         End If
 
         ' A new Font is created only when the size band changes, not on every text change.
-        If Not disp_font_size = mod_tamanho_Type Then
+        If Not disp_font_size = new_font_size Then
 
 
-            If mod_tamanho_Type = 18 Then
-                lbl_display.Font = New Font("Microsoft Sans Serif", mod_tamanho_Type, FontStyle.Bold)
+            If new_font_size = 18 Then
+                lbl_display.Font = New Font("Microsoft Sans Serif", new_font_size, FontStyle.Bold)
 
             Else
 
-                lbl_display.Font = New Font("Microsoft Sans Serif", mod_tamanho_Type, FontStyle.Regular)
+                lbl_display.Font = New Font("Microsoft Sans Serif", new_font_size, FontStyle.Regular)
             End If
         End If
 
@@ -334,8 +334,8 @@ Partial Public Class frm_softphone
     End Sub
 
 #Region "ROTINAS DE MUDANÇA DE PANELS"
-    Public Sub change_main_panel_mode(ByVal startap As Boolean)
-        If startap = True Then
+    Public Sub change_main_panel_mode(ByVal startup As Boolean)
+        If startup = True Then
             ''ao abrir o softphone, mostrar sempre o keyboard
             main_panel_mode = "keypad"
             img_panel_mode.Image = img_lib_panel_mode_clock.Image
@@ -675,12 +675,12 @@ Partial Public Class frm_softphone
 
     Private Sub img_header_DoubleClick(sender As Object, e As EventArgs) Handles img_header.DoubleClick
         ''Sub para maximizar e minimizar o teclado
-        If Me.Height = FRM_MIN_HEIGH Then
-            FRM_SET_HEIGH = FRM_MAX_HEIGH
+        If Me.Height = FRM_MIN_HEIGHT Then
+            FRM_SET_HEIGHT = FRM_MAX_HEIGHT
         Else
-            FRM_SET_HEIGH = FRM_MIN_HEIGH
+            FRM_SET_HEIGHT = FRM_MIN_HEIGHT
         End If
-        tmr_form_rezise.Enabled = True
+        tmr_form_resize.Enabled = True
     End Sub
     Public Sub set_audio_mode()
         ' The settings store device numbers from 1, and the SDK counts from 0, so 1 is subtracted.

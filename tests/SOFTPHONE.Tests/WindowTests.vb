@@ -212,8 +212,8 @@ Public Class WindowTests
                  Start()
                  Dim full = Phone.Height
                  ClickOn(Phone.img_key_pad)
-                 Assert.True(Phone.tmr_form_rezise.Enabled) ' animated, not at once
-                 WaitFor(Function() Not Phone.tmr_form_rezise.Enabled, "compactar")
+                 Assert.True(Phone.tmr_form_resize.Enabled) ' animated, not at once
+                 WaitFor(Function() Not Phone.tmr_form_resize.Enabled, "compactar")
                  Dim compact = Phone.Height
                  Assert.True(compact < full)
                  Assert.Equal(compact, S.app_sf_size)
@@ -227,7 +227,7 @@ Public Class WindowTests
                  Assert.Equal(compact, Phone.Height)
                  Assert.True(Phone.TopMost)
                  CallPrivate(Phone.img_header, "OnDoubleClick", EventArgs.Empty)
-                 WaitFor(Function() Not Phone.tmr_form_rezise.Enabled, "expandir")
+                 WaitFor(Function() Not Phone.tmr_form_resize.Enabled, "expandir")
                  Assert.Equal(full, Phone.Height)
                  Assert.Equal(full, S.app_sf_size)
                  Phone.mnu_aways_on_top.PerformClick()
