@@ -94,7 +94,7 @@ Partial Class frm_settings
         Me.trk_record_video_quality = New System.Windows.Forms.TrackBar()
         Me.cmdSaveSettings = New System.Windows.Forms.Button()
         Me.cmdCancelSettings = New System.Windows.Forms.Button()
-        Me.fdl_brorwser = New System.Windows.Forms.FolderBrowserDialog()
+        Me.fdl_browser = New System.Windows.Forms.FolderBrowserDialog()
         Me.lbl_bit_rate = New System.Windows.Forms.Label()
         Me.trk_record_bit_rate = New System.Windows.Forms.TrackBar()
         Me.Label24 = New System.Windows.Forms.Label()
@@ -1064,7 +1064,7 @@ Partial Class frm_settings
     Friend WithEvents txt_record_call_path As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents chk_record_call As System.Windows.Forms.CheckBox
-    Friend WithEvents fdl_brorwser As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents fdl_browser As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents cmd_clean_all As System.Windows.Forms.Button
     Friend WithEvents lbl_frame_rate As System.Windows.Forms.Label
     Friend WithEvents lbl_quality_valor As System.Windows.Forms.Label

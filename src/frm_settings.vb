@@ -483,11 +483,11 @@ Public Class frm_settings
     End Sub
 
     Private Sub cmd_open_folder_tela_Click(sender As System.Object, e As System.EventArgs)
-        fdl_brorwser.ShowDialog()
+        fdl_browser.ShowDialog()
     End Sub
     Private Sub cmd_open_folder_audio_Click(sender As System.Object, e As System.EventArgs) Handles cmd_open_folder_audio.Click
-        If fdl_brorwser.ShowDialog() = DialogResult.OK Then
-            txt_record_call_path.Text = fdl_brorwser.SelectedPath
+        If fdl_browser.ShowDialog() = DialogResult.OK Then
+            txt_record_call_path.Text = fdl_browser.SelectedPath
         End If
     End Sub
     Private Sub trk_record_video_quality_Scroll(sender As System.Object, e As System.EventArgs) Handles trk_record_video_quality.Scroll

@@ -7,7 +7,7 @@ Partial Public Class frm_softphone
     Inherits System.Windows.Forms.Form
     Implements SIPCallbackEvents
 
-    'This is important, sdklib sdklib will handle all jus tneed share this object.
+    'This is important, sdklib will handle all, just need share this object.
 
     Private Sub frm_softphone_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         '
